@@ -281,7 +281,7 @@ Public Class frmCadastroClientes
             txtId.Text = rst("id").Value.ToString
             ' This rebuilds the short code from the stored CNPJ with the same rule the CNPJ search
             ' uses, so the two stay in step.
-            txtIdCnpj.Text = Format(CInt(Right(Replace(CStr(rst("cnpj").Value), "-", ""), 6)), "000000")
+            txtIdCnpj.Text = Format(CInt(Strings.Right(Replace(CStr(rst("cnpj").Value), "-", ""), 6)), "000000")
             txtContrato.Text = rst("contrato").Value.ToString
             txtRazaoSocial.Text = rst("nome").Value.ToString
             txtCnpj.Text = rst("cnpj").Value.ToString

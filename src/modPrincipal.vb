@@ -178,7 +178,7 @@ Module modPrincipal
         Dim dMes As Date
 
         dMes = DateSerial(ano, mes + 1, 1)
-        Return (Day(DateSerial(Year(dMes), Month(dMes), Day(dMes) - 1)))
+        Return (DateAndTime.Day(DateSerial(Year(dMes), Month(dMes), DateAndTime.Day(dMes) - 1)))
     End Function
 
     Public Function GetUltimoDiaUtilDoMes(ByVal pAno As Integer, ByVal pMes As Integer) As Integer

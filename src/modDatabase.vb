@@ -1,0 +1,76 @@
+Module modDatabase
+
+    Private cnConexao As New Connection
+
+    ' Function - Conectar
+    ' Description - Abre a conexão com o servidor MySQL (dados de modPrincipal), se ainda não estiver aberta
+    Public Function Conectar() As Boolean
+        If cnConexao.State = 1 Then Return True
+        Try
+            cnConexao.Open("Server=" & mySqlHostName & ";Port=" & IIf(mySqlPort = "", "3306", mySqlPort) & ";" & _
+                           "Uid=" & mySqlUserName & ";Pwd=" & mySqlPassWord & ";" & _
+                           IIf(mySqlDataBase = "", "", "Database=" & mySqlDataBase & ";") & _
+                           "CharSet=utf8;TreatTinyAsBoolean=false;Connection Timeout=5")
+            Return True
+        Catch ex As Exception
+            cnConexao.Close()
+            Return False
+        End Try
+    End Function
+
+    ' Sub - Desconectar
+    ' Description - Fecha a conexão; a próxima consulta conecta de novo
+    Public Sub Desconectar()
+        cnConexao.Close()
+    End Sub
+
+    Private Function NovoComando(ByVal sql As String, ByVal parametros() As Object) As Command
+        Dim cmd As New Command
+        cmd.ActiveConnection = cnConexao
+        cmd.CommandText = sql
+        For Each valor In parametros
+            cmd.Parameters.Append(cmd.CreateParameter(Value:=valor))
+        Next
+        Return cmd
+    End Function
+
+    ' Function - Consultar
+    ' Description - Executa uma consulta e devolve as linhas no recordset (vazio em caso de erro)
+    ' Params - parametros - valores dos '?' do comando, em ordem
+    Public Function Consultar(ByVal sql As String, ByRef rs As Recordset, ByVal ParamArray parametros() As Object) As Boolean
+        If rs Is Nothing Then rs = New Recordset
+        rs.Close()
+        If Not Conectar() Then Return False
+        Try
+            rs.Open(NovoComando(sql, parametros))
+            Return True
+        Catch ex As Exception
+            rs.Close()
+            Return False
+        End Try
+    End Function
+
+    ' Function - Executar
+    ' Description - Executa um comando que não retorna linhas
+    ' Params - mostrarErro - exibe a mensagem de erro
+    '          parametros  - valores dos '?' do comando, em ordem
+    Public Function Executar(ByVal sql As String, ByVal mostrarErro As Boolean, ByVal ParamArray parametros() As Object) As Boolean
+        Try
+            If Not Conectar() Then Throw New Exception("Não foi possível conectar ao servidor MySQL (" & mySqlHostName & ").")
+            NovoComando(sql, parametros).Execute()
+            Return True
+        Catch ex As Exception
+            If mostrarErro Then MsgBox("Erro ao executar o comando:" & vbCrLf & ex.Message, MsgBoxStyle.Critical)
+            Return False
+        End Try
+    End Function
+
+    ' Function - GetLastInsertID
+    ' Description - Retorna o id gerado pelo último INSERT desta conexão (0 quando desconhecido)
+    Public Function GetLastInsertID(ByVal tabela As String) As Integer
+        Dim rs As New Recordset
+        If Consultar("SELECT LAST_INSERT_ID() AS `id` ", rs) AndAlso rs.RecordCount > 0 Then Return CInt(rs.Fields("id").Value)
+        Return 0
+    End Function
+
+End Module
