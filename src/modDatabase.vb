@@ -1,6 +1,28 @@
 Module modDatabase
 
     Private cnConexao As New Connection
+    Private ReadOnly chaveConexao As String = "HKEY_CURRENT_USER\Software\Fornecedor Exemplo\" & nomeSistema & "\MySQL"
+
+    ' Sub - LerConexaoMySql
+    ' Description - Lê do registro os parâmetros de conexão com o servidor MySQL
+    Public Sub LerConexaoMySql()
+        mySqlHostName = CStr(My.Computer.Registry.GetValue(chaveConexao, "Hostname", "localhost"))
+        mySqlPort = CStr(My.Computer.Registry.GetValue(chaveConexao, "Port", "3306"))
+        mySqlUserName = CStr(My.Computer.Registry.GetValue(chaveConexao, "Username", "fatg3"))
+        mySqlPassWord = CStr(My.Computer.Registry.GetValue(chaveConexao, "Password", "fatg3"))
+    End Sub
+
+    ' Sub - GravarConexaoMySql
+    ' Description - Grava no registro os parâmetros de conexão e reconecta com eles
+    Public Function GravarConexaoMySql(ByVal host As String, ByVal porta As String, ByVal usuarioMySql As String, ByVal senha As String) As Boolean
+        My.Computer.Registry.SetValue(chaveConexao, "Hostname", host)
+        My.Computer.Registry.SetValue(chaveConexao, "Port", porta)
+        My.Computer.Registry.SetValue(chaveConexao, "Username", usuarioMySql)
+        My.Computer.Registry.SetValue(chaveConexao, "Password", senha)
+        Call LerConexaoMySql()
+        Desconectar()
+        Return Conectar()
+    End Function
 
     ' Function - Conectar
     ' Description - Abre a conexão com o servidor MySQL (dados de modPrincipal), se ainda não estiver aberta

@@ -1,0 +1,4 @@
+' ESQUELETO - a completar
+Public Class frmCadastroInfoIcmsNfe
+    Inherits System.Windows.Forms.Form
+End Class

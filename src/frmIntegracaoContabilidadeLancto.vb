@@ -1,0 +1,4 @@
+' ESQUELETO - a completar
+Public Class frmIntegracaoContabilidadeLancto
+    Inherits System.Windows.Forms.Form
+End Class

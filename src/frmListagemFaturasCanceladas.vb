@@ -1,0 +1,4 @@
+' ESQUELETO - a completar
+Public Class frmListagemFaturasCanceladas
+    Inherits System.Windows.Forms.Form
+End Class
