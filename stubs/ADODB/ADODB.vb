@@ -157,16 +157,16 @@ Public Class Recordset
         If comando Is Nothing Then comando = New Command With {.ActiveConnection = ActiveConnection, .CommandText = CStr(Source)}
         Close()
         Using cmd = comando.Preparar(), leitor = cmd.ExecuteReader()
-            Dim nomes(leitor.FieldCount - 1) As String
+            Dim colunas(leitor.FieldCount - 1) As String
             For i = 0 To leitor.FieldCount - 1
-                nomes(i) = leitor.GetName(i)
+                colunas(i) = leitor.GetName(i)
             Next
             While leitor.Read()
                 Dim valores(leitor.FieldCount - 1) As Object
                 leitor.GetValues(valores)
                 Linhas.Add(valores)
             End While
-            Nomes = nomes
+            Nomes = colunas
         End Using
     End Sub
 

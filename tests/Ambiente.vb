@@ -1,0 +1,117 @@
+' Ambiente comum dos testes: recria o banco MariaDB de database/schema.sql, entra no sistema
+' pela tela de login como o usuário e responde às caixas de mensagem e janelas modais que as
+' telas abrem (os testes enfileiram as respostas antes de clicar).
+Public Module Ambiente
+    Public ReadOnly PortaBanco As String = If(Environment.GetEnvironmentVariable("FATG3_DB_PORT"), "3306")
+    Public ReadOnly Mensagens As New List(Of String)
+    Private ReadOnly respostas As New Queue(Of Object) ' MsgBoxResult para a próxima mensagem, Action(Of Form) para a próxima janela modal
+    Private ReadOnly atendidas As New HashSet(Of Form)
+    <ThreadStatic> Private relogio As Timer
+
+    ' Sub - RecriarBanco
+    ' Description - Apaga e recria os bancos a partir de database/schema.sql
+    Public Sub RecriarBanco()
+        modDatabase.Desconectar()
+        Using cn As New MySqlConnector.MySqlConnection("Server=localhost;Port=" & PortaBanco & ";Uid=fatg3;Pwd=fatg3;CharSet=utf8")
+            cn.Open()
+            Using cmd As New MySqlConnector.MySqlCommand(IO.File.ReadAllText(IO.Path.Combine(My.Application.Info.DirectoryPath, "schema.sql")), cn)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
+    ' Function - Entrar
+    ' Description - Recria o banco, abre o login como o programa (parâmetros de conexão no registro) e entra
+    Public Function Entrar(Optional ByVal login As String = "admin", Optional ByVal senha As String = "admin") As frmPrincipal
+        FecharTudo()
+        RecriarBanco()
+        GravarConexaoMySql("localhost", PortaBanco, "fatg3", "fatg3")
+        Dim frm As frmLogin = Global.WelroRa.NET.My.MyProject.Forms.frmLogin
+        frm.Show()
+        frm.txtUsuario.Text = login
+        frm.txtSenha.Text = senha
+        frm.btOk.PerformClick()
+        Application.DoEvents()
+        Return Aberta(Of frmPrincipal)()
+    End Function
+
+    ' Sub - Responder
+    ' Description - Resposta da próxima caixa de mensagem (sem resposta enfileirada: Sim/OK)
+    Public Sub Responder(ByVal resposta As MsgBoxResult)
+        Vigiar()
+        respostas.Enqueue(resposta)
+    End Sub
+
+    ' Sub - AoAbrir
+    ' Description - Ação sobre a próxima janela modal (ShowDialog, diálogos de arquivo) que não seja uma mensagem
+    Public Sub AoAbrir(ByVal acao As Action(Of Form))
+        Vigiar()
+        respostas.Enqueue(acao)
+    End Sub
+
+    ' Sub - EscolherArquivo
+    ' Description - Responde ao próximo diálogo de arquivo do Mono com o caminho dado
+    Public Sub EscolherArquivo(ByVal caminho As String)
+        AoAbrir(Sub(f)
+                    Dim dialogo As FileDialog = CType(f.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f), FileDialog)
+                    If dialogo Is Nothing Then
+                        For Each c In Controles(f).OfType(Of ComboBox)()
+                            c.Text = caminho
+                        Next
+                        For Each b In Controles(f).OfType(Of Button)()
+                            If b.Text.Contains("Open") Or b.Text.Contains("Save") Or b.Text.Contains("OK") Then b.PerformClick() : Exit For
+                        Next
+                    End If
+                End Sub)
+    End Sub
+
+    Private Function Controles(ByVal pai As Control) As IEnumerable(Of Control)
+        Return pai.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(Controles(c)))
+    End Function
+
+    ' Function - Aberta
+    ' Description - A janela aberta do tipo pedido (Nothing se nenhuma)
+    Public Function Aberta(Of T As Form)() As T
+        Application.DoEvents()
+        Return Application.OpenForms.OfType(Of T)().FirstOrDefault()
+    End Function
+
+    ' Sub - FecharTudo
+    ' Description - Fecha as janelas abertas e limpa as mensagens e respostas
+    Public Sub FecharTudo()
+        For Each f In Application.OpenForms.Cast(Of Form)().Reverse().ToList()
+            Try
+                f.Close()
+            Catch ex As Exception
+            End Try
+            If Not f.IsDisposed Then f.Dispose()
+        Next
+        Application.DoEvents()
+        Mensagens.Clear()
+        respostas.Clear()
+        atendidas.Clear()
+    End Sub
+
+    Private Sub Vigiar()
+        If relogio IsNot Nothing Then Return
+        relogio = New Timer With {.Interval = 50}
+        AddHandler relogio.Tick, AddressOf Atender
+        relogio.Start()
+    End Sub
+
+    Private Sub Atender(ByVal sender As Object, ByVal e As EventArgs)
+        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+            If atendidas.Contains(f) OrElse Not f.Visible Then Continue For
+            If f.GetType().Name = "MessageBoxForm" Then
+                atendidas.Add(f)
+                Mensagens.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
+                Dim resposta As MsgBoxResult = MsgBoxResult.Yes
+                If respostas.Count > 0 AndAlso TypeOf respostas.Peek() Is MsgBoxResult Then resposta = respostas.Dequeue()
+                f.DialogResult = CType(resposta, DialogResult)
+            ElseIf f.Modal AndAlso respostas.Count > 0 AndAlso TypeOf respostas.Peek() Is Action(Of Form) Then
+                atendidas.Add(f)
+                CType(respostas.Dequeue(), Action(Of Form))(f)
+            End If
+        Next
+    End Sub
+End Module

@@ -1,0 +1,24 @@
+' Ponto de entrada dos testes: roda o xunit neste processo, para que o executável dos testes
+' seja a "entry assembly" e a pasta do programa (My.Application.Info.DirectoryPath) seja a
+' pasta onde estão o programa e seus arquivos, como na instalação.
+Module Executar
+    Function Main(ByVal args As String()) As Integer
+        Dim passaram, falharam As Integer
+        Dim fim As New Threading.ManualResetEvent(False)
+        Using runner = Xunit.Runners.AssemblyRunner.WithoutAppDomain(GetType(Executar).Assembly.Location)
+            runner.OnTestPassed = Sub(i) passaram += 1
+            runner.OnTestFailed = Sub(i)
+                                      falharam += 1
+                                      Console.WriteLine("[FALHOU] " & i.TestDisplayName & ": " & i.ExceptionMessage & vbLf & i.ExceptionStackTrace)
+                                  End Sub
+            runner.OnExecutionComplete = Sub(i) fim.Set()
+            runner.Start(If(args.Length > 0, args(0), Nothing), parallel:=False)
+            fim.WaitOne()
+            While runner.Status <> Xunit.Runners.AssemblyRunnerStatus.Idle
+                Threading.Thread.Sleep(50)
+            End While
+        End Using
+        Console.WriteLine(passaram & " passed, " & falharam & " failed")
+        Return If(falharam = 0 And passaram > 0, 0, 1)
+    End Function
+End Module

@@ -1,0 +1,32 @@
+Public Class LoginTests
+
+    <Fact>
+    Public Sub AdminEntraNaEmpresaEAbreAJanelaPrincipal()
+        Dim principal = Entrar()
+        Assert.NotNull(principal)
+        Assert.Equal("fatg3_demo", strBancoDados)
+        Assert.Equal("Administrador", usuario.tipoAcesso)
+        Assert.Null(Aberta(Of frmLogin)())
+    End Sub
+
+    <Fact>
+    Public Sub SenhaErradaOuCampoVazioNaoEntram()
+        Assert.Null(Entrar("admin", "errada"))
+        Assert.Contains("Usuário ou senha inválidos.", Mensagens)
+        Dim frm = Aberta(Of frmLogin)()
+        frm.txtSenha.Text = ""
+        frm.btOk.PerformClick()
+        Assert.Contains("Informe o usuário e a senha.", Mensagens)
+        Assert.Null(Aberta(Of frmPrincipal)())
+    End Sub
+
+    <Fact>
+    Public Sub BancoSemNumeroMostraAMensagem()
+        Dim principal = Entrar()
+        principal.MenuCadastroBancos.PerformClick()
+        Dim frm = Aberta(Of frmCadastroBancos)()
+        Responder(MsgBoxResult.Ok)
+        frm.btSalvar.PerformClick()
+        Assert.Contains("Campo Número é obrigatório!", Mensagens)
+    End Sub
+End Class
