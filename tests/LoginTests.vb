@@ -30,3 +30,22 @@ Public Class LoginTests
         Assert.Contains("Campo Número é obrigatório!", Mensagens)
     End Sub
 End Class
+
+Public Class ConexaoTests
+
+    <Fact>
+    Public Sub ParametrosDeConexaoGravamEReconectam()
+        Dim principal = Entrar()
+        principal.MenuParametrosConexao.PerformClick()
+        Dim frm = Aberta(Of frmMySqlConfig)()
+        Assert.Equal(PortaBanco, frm.txtPorta.Text)
+        frm.txtPorta.Text = "1"
+        frm.btSalvar.PerformClick()
+        Assert.Contains("não foi possível conectar", Mensagens.Last())
+        Assert.False(Consultar("SELECT 1", New ADODB.Recordset))
+        frm.txtPorta.Text = PortaBanco
+        frm.btSalvar.PerformClick()
+        Assert.Contains("Conexão com o servidor MySQL estabelecida", Mensagens.Last())
+        Assert.True(Consultar("SELECT 1", New ADODB.Recordset))
+    End Sub
+End Class
