@@ -135,7 +135,7 @@ Public Class frmIntegracaoContabilidadeEstorno
                 Dim totalMeses As Double = DateDiff(DateInterval.Month, dtInicial.Value, dtFinal.Value)
                 If totalMeses > 0 Then
                     Dim dtEmissao As Date = dtInicial.Value
-                    For j As Double = 0 To totalMeses - 1
+                    For j As Double = 0 To totalMeses
                         ReDim Preserve periodo(CInt(j))
                         periodo(CInt(j)) = Format(dtEmissao.AddMonths(j), "yyyyMM")
                     Next
@@ -201,6 +201,14 @@ Public Class frmIntegracaoContabilidadeEstorno
 
     Private Sub btFechar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btFechar.Click
         Me.Close()
+    End Sub
+
+    Private Sub btSelAll_Click(sender As Object, e As EventArgs) Handles btSelAll.Click
+        checkAllListViewItens(Me.listLanctos)
+    End Sub
+
+    Private Sub btSelNone_Click(sender As Object, e As EventArgs) Handles btSelNone.Click
+        unCheckAllListViewItens(Me.listLanctos)
     End Sub
 
     Private Sub LimparCampos()

@@ -9,14 +9,16 @@ Public Module Ambiente
     <ThreadStatic> Private relogio As Timer
 
     ' Sub - RecriarBanco
-    ' Description - Apaga e recria os bancos a partir de database/schema.sql
+    ' Description - Apaga e recria os bancos a partir de database/schema.sql e dos stand-ins de stubs/databases
     Public Sub RecriarBanco()
         modDatabase.Desconectar()
         Using cn As New MySqlConnector.MySqlConnection("Server=localhost;Port=" & PortaBanco & ";Uid=fatg3;Pwd=fatg3;CharSet=utf8")
             cn.Open()
-            Using cmd As New MySqlConnector.MySqlCommand(IO.File.ReadAllText(IO.Path.Combine(My.Application.Info.DirectoryPath, "schema.sql")), cn)
-                cmd.ExecuteNonQuery()
-            End Using
+            For Each arquivo In {"schema.sql", "contabilidade.sql", "financeiro.sql", "parametros.sql"}
+                Using cmd As New MySqlConnector.MySqlCommand(IO.File.ReadAllText(IO.Path.Combine(My.Application.Info.DirectoryPath, arquivo)), cn)
+                    cmd.ExecuteNonQuery()
+                End Using
+            Next
         End Using
     End Sub
 
