@@ -54,7 +54,7 @@ Public Module Ambiente
     Public Sub EscolherArquivo(ByVal caminho As String)
         AoAbrir(Sub(f)
                     Dim dialogo As FileDialog = CType(f.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f), FileDialog)
-                    If dialogo Is Nothing Then
+                    If dialogo IsNot Nothing Then
                         For Each c In Controles(f).OfType(Of ComboBox)()
                             c.Text = caminho
                         Next
@@ -100,6 +100,7 @@ Public Module Ambiente
     End Sub
 
     Private Sub Atender(ByVal sender As Object, ByVal e As EventArgs)
+        atendidas.RemoveWhere(Function(f) Not f.Visible) ' um diálogo reaproveitado (SaveFileDialog) volta a ser atendido ao reabrir
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
             If atendidas.Contains(f) OrElse Not f.Visible Then Continue For
             If f.GetType().Name = "MessageBoxForm" Then
