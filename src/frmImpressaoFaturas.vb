@@ -110,7 +110,7 @@ Public Class frmImpressaoFaturas
     ''' The hidden pickers keep the previous and current values. When the month wraps in the up-down
     ''' control, the year is carried, so 12/2023 stepped up becomes 01/2024.
     ''' </summary>
-    Private Sub dtpCompetencia_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub dtpCompetencia_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpCompetencia.ValueChanged
 
         dtpAnterior.Value = dtpAtual.Value
         dtpAtual.Value = dtpCompetencia.Value

@@ -27,7 +27,9 @@ Public Class RelatoriosTests
         Fatura(1, 1, #3/1/2026#, 1500D)
         principal.MenuFaturasImprimirFaturas.PerformClick()
         Dim frm = Aberta(Of frmImpressaoFaturas)()
-        frm.dtpCompetencia.Value = #2/1/2026#
+        frm.dtpCompetencia.Value = #12/1/2025#
+        frm.dtpCompetencia.Value = #1/1/2025# ' o seletor passou do mês 12 para o 1 sem mudar o ano: o ano avança
+        Assert.Equal(#1/1/2026#, frm.dtpCompetencia.Value)
         Responder(MsgBoxResult.Ok)
         frm.botaoImprimir.PerformClick()
         SemRelatorio("Não existem faturas no período informado!")

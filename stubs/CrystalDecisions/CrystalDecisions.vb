@@ -198,6 +198,7 @@ Namespace CrystalDecisions.Windows.Forms
             Dim painel As New System.Windows.Forms.Panel With {.Dock = System.Windows.Forms.DockStyle.Fill}
             Dim aba As New System.Windows.Forms.TabPage("Main Report")
             aba.Controls.Add(texto)
+            AddHandler texto.SizeChanged, Sub() Ajustar()
             abas.TabPages.Add(aba)
             painel.Controls.Add(abas)
             Controls.Add(painel)
@@ -247,8 +248,17 @@ Namespace CrystalDecisions.Windows.Forms
         End Function
 
         Private Sub Mostrar()
-            Dim linhas = If(paginas.Count = 0, New List(Of String), paginas(pagina - 1))
-            texto.Text = String.Join(vbCrLf, linhas)
+            texto.Text = String.Join(vbCrLf, PaginaAtual())
+            Ajustar()
+        End Sub
+
+        Private Function PaginaAtual() As List(Of String)
+            Return If(paginas.Count = 0, New List(Of String), paginas(pagina - 1))
+        End Function
+
+        ' O tamanho da fonte segue o zoom; largura da página e página inteira se ajustam ao tamanho da área
+        Private Sub Ajustar()
+            Dim linhas = PaginaAtual()
             Dim tamanho As Single = TamanhoFonte * nivelZoom / 100
             If nivelZoom = 1 Or nivelZoom = 2 Then
                 Dim base As New System.Drawing.Font(System.Drawing.FontFamily.GenericMonospace, TamanhoFonte)
