@@ -282,6 +282,10 @@ INSERT  INTO `pesquisa`(`tabela`,`campo`,`descricao`,`filtro`,`coluna`,`formato`
 INSERT INTO `empresa` (`id_empresa`, `nome`, `cnpj`, `ie`, `im`, `endereco`, `numero`, `bairro`, `cod_municipio`, `municipio`, `cod_uf`, `uf`, `cep`, `fone`, `fax`, `logotipo`)
 VALUES (1, 'Geradora Demonstração Ltda', '11.222.333/0001-81', '101234567', '1234567', 'Avenida Central', '100', 'Centro', 5208707, 'Goiânia', 52, 'GO', '74000-000', '(62) 3000-0000', '(62) 3000-0001', NULL);
 
+INSERT INTO `cod_uf_municipio` (`cod_uf`, `uf`, `cod_municipio`, `nome_municipio`) VALUES
+(52, 'GO', 5208707, 'Goiânia'),
+(35, 'SP', 3550308, 'São Paulo');
+
 INSERT INTO `cfop` (`cfop`, `descricao`, `aplicacao`, `ativo`) VALUES
 (5000, 'Saídas ou prestações de serviços para o estado', NULL, 'GRUPO'),
 (5250, 'Vendas de energia elétrica', NULL, 'SUBGRUPO'),

@@ -670,7 +670,7 @@ Public Class frmPrincipal
             frm.Items.Add("integracao.financeiro.fornecedor.pis|0|")
             frm.Items.Add("nfe.infoAdicionais.icms.naoIncidencia.dentroEstado|ICMS não destacado conforme Artigo 30 do Anexo VIII - Decreto 4.852/97 - RCTE/GO.|Mensagem de isenção de ICMS em operações de venda de energia para dentro do estado.")
             frm.Items.Add("nfe.infoAdicionais.icms.naoIncidencia.foraEstado|Não incidência de ICMS conforme Artigo 79, Inciso I, alínea b - Decreto 4.852/97 - RCTE/GO.|Mensagem de isenção de ICMS em operações de venda de energia para fora do estado.")
-            frm.Items.Add("parcela.vencimento|Indica os vencimentos das parcelas.|")
+            frm.Items.Add("parcela.vencimento|2|Indica como devem ser geradas as datas de vencimento das parcelas. [1: 15, 25, 05 / 2: 20, 30 e 10]")
 
             ' Each entry has the form chave|valor|descricao with exactly two pipes. For example,
             ' "impostos.percentual.pis|0,65|" gives chave "impostos.percentual.pis", valor "0,65"

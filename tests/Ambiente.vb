@@ -24,6 +24,8 @@ Public Module Ambiente
     ' Description - Recria o banco, abre o login como o programa (parâmetros de conexão no registro) e entra
     Public Function Entrar(Optional ByVal login As String = "admin", Optional ByVal senha As String = "admin") As frmPrincipal
         FecharTudo()
+        Vigiar()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("pt-BR") ' como nas máquinas dos usuários (máscaras, "0,65")
         RecriarBanco()
         GravarConexaoMySql("localhost", PortaBanco, "fatg3", "fatg3")
         Dim frm As frmLogin = Global.WelroRa.NET.My.MyProject.Forms.frmLogin
