@@ -219,7 +219,7 @@ Public Class frmCadastroPermissaoMenu
 
                 'Pesquisar pelo perfil
                 Dim adoRs2 As New ADODB.Recordset()
-                vSql = "SELECT * FROM `" & strPrefixoTabelas & "`.`permissao_menu_det` WHERE `id_permissao` = " & txtCodigo.Text & " "
+                vSql = "SELECT * FROM `" & strPrefixoTabelas & "`.`permissao_menu_det` WHERE `id_permissao` = " & txtCodigo.Text & " ORDER BY `parent_id` = -1 DESC, `id_detalhe` "
 
                 If Consultar(vSql, adoRs2) Then
 
@@ -227,9 +227,10 @@ Public Class frmCadastroPermissaoMenu
 
                         Do While Not adoRs2.EOF
                             ' Setting Checked fires AfterCheck, which pushes the state down to the
-                            ' children. Later rows for those children overwrite it, so the result
-                            ' depends on the order the rows come back. Rows whose name is no
-                            ' longer in the menu match nothing, and new menu items stay unchecked.
+                            ' children, so parents are read first (top menus, numbered after their
+                            ' items, then the rest in tree order) and each child's own row wins. Rows
+                            ' whose name is no longer in the menu match nothing, and new menu items
+                            ' stay unchecked.
                             getTree(tvPermissoes.Nodes, adoRs2.Fields("name").Value, adoRs2.Fields("habilitado").Value)
 
                             adoRs2.MoveNext()

@@ -10,7 +10,12 @@ Public Class CadastrosTests
 
     ' Tecla pressionada no controle, como o usuário
     Friend Shared Sub Tecla(ByVal controle As Control, ByVal tecla As Keys)
-        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(controle, {New KeyEventArgs(tecla)})
+        Disparar(controle, "OnKeyDown", New KeyEventArgs(tecla))
+    End Sub
+
+    ' Evento do controle (OnDoubleClick, OnKeyDown...), como se viesse do usuário
+    Friend Shared Sub Disparar(ByVal controle As Control, ByVal metodo As String, ByVal args As EventArgs)
+        GetType(Control).GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(controle, {args})
     End Sub
 
     ' Escolhe na pesquisa aberta o registro de chave dada (pesquisando antes o texto no campo, se dados)
@@ -121,5 +126,117 @@ Public Class CadastrosTests
         frm.botaoSalvar.PerformClick()
         Assert.Contains("O CNPJ digitado é inválido!" & vbCrLf & vbCrLf & "Por favor, digite um CNPJ válido.", Mensagens)
         Assert.Equal(0L, Valor("SELECT COUNT(*) FROM `clientes`"))
+    End Sub
+
+    <Fact>
+    Public Sub ContatoNovoSalvaPesquisaEExclui()
+        Entrar().MenuCadastroDeContatos.PerformClick()
+        Dim frm = Aberta(Of frmCadastroContatos)()
+        frm.botaoNovo.PerformClick()
+        frm.txtNome.Text = "João"
+        frm.txtEmail.Text = "joao@exemplo.com"
+        frm.botaoSalvar.PerformClick()
+        Dim id = CStr(Valor("SELECT `id` FROM `contatos` WHERE `nome` = 'João' AND `email` = 'joao@exemplo.com'"))
+        frm.botaoProcurar.PerformClick()
+        Escolher(id)
+        Assert.Equal("João", frm.txtNome.Text)
+        frm.botaoExcluir.PerformClick()
+        Assert.Equal(0L, Valor("SELECT COUNT(*) FROM `contatos`"))
+    End Sub
+
+    <Fact>
+    Public Sub CfopListaEAlternaAtivoComDuploClique()
+        Entrar().MenuCadastroCFOP.PerformClick()
+        Dim frm = Aberta(Of frmCadastroCFOP)()
+        Assert.Equal(16, frm.lvCfop.Items.Count)
+        Dim item = frm.lvCfop.Items.Cast(Of ListViewItem)().First(Function(i) i.Text = "5251")
+        item.Selected = True
+        Disparar(frm.lvCfop, "OnDoubleClick", EventArgs.Empty)
+        Assert.Equal("N", Valor("SELECT `ativo` FROM `cfop` WHERE `cfop` = 5251"))
+        Assert.Equal("Não", item.SubItems(2).Text)
+        Disparar(frm.lvCfop, "OnDoubleClick", EventArgs.Empty)
+        Assert.Equal("S", Valor("SELECT `ativo` FROM `cfop` WHERE `cfop` = 5251"))
+    End Sub
+
+    <Fact>
+    Public Sub UsuarioNovoSalvaComEmpresasPesquisaEExclui()
+        Dim principal = Entrar()
+        modDatabase.Executar("INSERT INTO `fatg3`.`permissao_menu` (`id_permissao`, `descricao`) VALUES (1, 'Operador')", True)
+        principal.MenuCadastroContasDeUsuarios.PerformClick()
+        Dim frm = Aberta(Of frmCadastroUsuarios)()
+        frm.botaoNovo.PerformClick()
+        frm.txtNomeCompleto.Text = "José"
+        frm.txtLogin.Text = "jose"
+        frm.txtSenha.Text = "segredo"
+        frm.txtConfirmacaoSenha.Text = "segredo"
+        frm.rbLimitado.Checked = True
+        frm.cbPerfilMenu.SelectedIndex = 0
+        frm.lvEmpresas.Items(0).Checked = True
+        frm.botaoSalvar.PerformClick()
+        Dim id = CStr(Valor("SELECT `id` FROM `fatg3`.`usuarios` WHERE `login` = 'jose' AND `perfil_menu` = 1 AND `administrador` = 0"))
+        Assert.Equal(Crypt("segredo"), Valor("SELECT `senha` FROM `fatg3`.`usuarios` WHERE `id` = ?", id))
+        Assert.Equal(1, CInt(Valor("SELECT `permissao` FROM `fatg3`.`usuarios_empresas` WHERE `id_usuario` = ? AND `empresa` = 'DEMO'", id)))
+        frm.botaoProcurar.PerformClick()
+        Escolher(id, "Login", "jos")
+        Assert.Equal("jose", frm.txtLogin.Text)
+        Assert.Equal("segredo", frm.txtSenha.Text)
+        Assert.True(frm.lvEmpresas.Items(0).Checked)
+        frm.botaoExcluir.PerformClick()
+        Assert.Null(Valor("SELECT `id` FROM `fatg3`.`usuarios` WHERE `login` = 'jose'"))
+    End Sub
+
+    <Fact>
+    Public Sub PerfilCriadoDaArvoreLimitaOsMenusDoUsuario()
+        Dim principal = Entrar()
+        principal.MenuCadastroPermissoesAcesso.PerformClick()
+        Dim frm = Aberta(Of frmCadastroPermissaoMenu)()
+        frm.btNovo.PerformClick()
+        frm.txtDescricao.Text = "Somente bancos"
+        frm.tvPermissoes.Nodes.Find("MenuCadastro", False)(0).Checked = True
+        frm.tvPermissoes.Nodes.Find("MenuCadastroDeClientes", True)(0).Checked = False
+        frm.btSalvar.PerformClick()
+        Assert.Contains("Perfil gravado com sucesso!", Mensagens)
+        Dim codigo = frm.txtCodigo.Text
+        frm.btNovo.PerformClick()
+        frm.btPesquisar.PerformClick()
+        Escolher(codigo, "Descrição", "bancos")
+        Assert.Equal("Somente bancos", frm.txtDescricao.Text)
+        Assert.True(frm.tvPermissoes.Nodes.Find("MenuCadastroBancos", True)(0).Checked)
+        Assert.False(frm.tvPermissoes.Nodes.Find("MenuCadastroDeClientes", True)(0).Checked)
+        Assert.False(frm.tvPermissoes.Nodes.Find("MenuFaturas", False)(0).Checked)
+
+        modDatabase.Executar("INSERT INTO `fatg3`.`usuarios` (`id`, `nome`, `login`, `senha`, `perfil_menu`) VALUES (2, 'Ana', 'ana', ?, ?)", True, Crypt("ana1"), codigo)
+        modDatabase.Executar("INSERT INTO `fatg3`.`usuarios_empresas` (`id_usuario`, `empresa`, `permissao`) VALUES (2, 'DEMO', 1)", True)
+        principal.MenuTrocarUsuário.PerformClick()
+        Dim login = Aberta(Of frmLogin)()
+        Assert.Null(Aberta(Of frmPrincipal)())
+        login.txtUsuario.Text = "ana"
+        login.txtSenha.Text = "ana1"
+        login.btOk.PerformClick()
+        principal = Aberta(Of frmPrincipal)()
+        Assert.Equal("ana", usuario.login)
+        Assert.True(principal.MenuCadastroBancos.Enabled)
+        Assert.False(principal.MenuCadastroDeClientes.Enabled)
+        Assert.False(principal.MenuFaturas.Enabled)
+        Assert.False(principal.menuManutencao.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub PerfilComUsuarioNaoEExcluidoESemUsuarioE()
+        Dim principal = Entrar()
+        modDatabase.Executar("INSERT INTO `fatg3`.`permissao_menu` (`id_permissao`, `descricao`) VALUES (5, 'Livre'), (6, 'Em uso')", True)
+        modDatabase.Executar("UPDATE `fatg3`.`usuarios` SET `perfil_menu` = 6", True)
+        principal.MenuCadastroPermissoesAcesso.PerformClick()
+        Dim frm = Aberta(Of frmCadastroPermissaoMenu)()
+        frm.btPesquisar.PerformClick()
+        Escolher("6")
+        frm.btExcluir.PerformClick()
+        Assert.Contains("Não é possível excluir o perfil selecionado, pois existe um ou mais usuários vinculados a ele!", Mensagens)
+        Assert.Equal(2L, Valor("SELECT COUNT(*) FROM `fatg3`.`permissao_menu`"))
+        frm.btPesquisar.PerformClick()
+        Escolher("5")
+        frm.btExcluir.PerformClick()
+        Assert.Contains("Perfil excluído com sucesso!", Mensagens)
+        Assert.Null(Valor("SELECT `id_permissao` FROM `fatg3`.`permissao_menu` WHERE `id_permissao` = 5"))
     End Sub
 End Class
