@@ -239,4 +239,35 @@ Public Class CadastrosTests
         Assert.Contains("Perfil excluído com sucesso!", Mensagens)
         Assert.Null(Valor("SELECT `id_permissao` FROM `fatg3`.`permissao_menu` WHERE `id_permissao` = 5"))
     End Sub
+
+    <Fact>
+    Public Sub PesquisaParcialOuInteiraESemRegistroEscolhido()
+        Entrar().MenuCadastroBancos.PerformClick()
+        modDatabase.Executar("INSERT INTO `bancos` (`id`, `nome`) VALUES ('001', 'Banco Um'), ('002', 'Banco Umbu')", True)
+        modDatabase.Executar("UPDATE `pesquisa` SET `tipo_pesquisa` = 'I' WHERE `tabela` = 'bancos' AND `campo` = 'agencia'", True)
+        Dim frm = Aberta(Of frmCadastroBancos)()
+        frm.btPesquisar.PerformClick()
+        Dim p = Aberta(Of frmPesquisa)()
+        Assert.Equal(2, p.lvResultado.Items.Count)
+        Assert.Equal(HorizontalAlignment.Right, p.lvResultado.Columns(0).TextAlign)
+        p.cbCampo.SelectedItem = "Nome"
+        p.txtPesquisa.Text = "Umb"
+        Tecla(p.txtPesquisa, Keys.Enter)
+        Assert.Equal("002", p.lvResultado.Items.Cast(Of ListViewItem)().Single().Tag)
+        p.cbCampo.SelectedItem = "Agência"
+        p.txtPesquisa.Text = ""
+        modDatabase.Executar("UPDATE `bancos` SET `agencia` = '1234' WHERE `id` = '001'", True)
+        p.txtPesquisa.Text = "123"
+        p.btPesquisar.PerformClick()
+        Assert.Equal(0, p.lvResultado.Items.Count)
+        p.btSelecionar.PerformClick()
+        Assert.Contains("Selecione um registro.", Mensagens)
+        Assert.Same(p, Aberta(Of frmPesquisa)())
+        p.txtPesquisa.Text = "1234"
+        p.btPesquisar.PerformClick()
+        Assert.Equal("001", p.lvResultado.Items.Cast(Of ListViewItem)().Single().Tag)
+        Tecla(p, Keys.Escape)
+        Assert.Null(Aberta(Of frmPesquisa)())
+        Assert.Equal("", frm.txtNumero.Text)
+    End Sub
 End Class
