@@ -12,6 +12,7 @@ Public Class frmCadastroBancos
         Me.txtConta.Text = ""
         Me.txtDigito.Text = ""
         Me.txtContaContabil.Text = ""
+        Me.chkContaPadrao.Checked = False
         Me.txtNumero.Focus()
     End Sub
 
@@ -38,6 +39,7 @@ Public Class frmCadastroBancos
                 Me.txtConta.Text = Rs!conta.Value
                 Me.txtDigito.Text = Rs!digito.Value
                 Me.txtContaContabil.Text = Rs!final_conta_contabil.Value
+                Me.chkContaPadrao.Checked = Not IsDBNull(Rs!conta_padrao.Value) AndAlso CBool(Rs!conta_padrao.Value)
             Else
                 Me.Limpar()
             End If

@@ -138,7 +138,9 @@ Public Class frmPesquisa
     End Sub
 
     Private Sub frmPesquisa_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        Dim dono As Form = Me.Owner
         SetWindowTheme(lvResultado.Handle, "explorer", Nothing)
+        If dono IsNot Nothing Then centerFormByOwner(Me, dono)
         If pTituloJanela <> "" Then Me.Text = pTituloJanela
         Pesquisar()
     End Sub

@@ -42,13 +42,16 @@ Public Class CadastrosTests
         frm.txtConta.Text = "5678"
         frm.txtDigito.Text = "9"
         frm.txtContaContabil.Text = "00.001"
+        frm.chkContaPadrao.Checked = True
         frm.btSalvar.PerformClick()
         Assert.Equal("", frm.txtNome.Text)
+        Assert.False(frm.chkContaPadrao.Checked)
         frm.btPesquisar.PerformClick()
         Assert.Equal("Pesquisar Bancos", Aberta(Of frmPesquisa)().Text)
         Escolher("001")
         Assert.Equal("001", frm.txtNumero.Text)
         Assert.Equal("Banco Um", frm.txtNome.Text)
+        Assert.True(frm.chkContaPadrao.Checked)
         frm.btExcluir.PerformClick()
         Assert.Equal(0L, Valor("SELECT COUNT(*) FROM `bancos`"))
     End Sub
