@@ -40,7 +40,6 @@ Partial Class frmAguarde
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.BackColor = System.Drawing.Color.White
         Me.ClientSize = New System.Drawing.Size(300, 70)
         Me.ControlBox = False
         Me.Controls.Add(Me.lblMensagem)

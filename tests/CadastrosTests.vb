@@ -140,9 +140,11 @@ Public Class CadastrosTests
         frm.txtEmail.Text = "joao@exemplo.com"
         frm.botaoSalvar.PerformClick()
         Dim id = CStr(Valor("SELECT `id` FROM `contatos` WHERE `nome` = 'João' AND `email` = 'joao@exemplo.com'"))
+        modDatabase.Executar("INSERT INTO `clientes` (`contrato`, `nome`, `cnpj`, `id_contato`) VALUES ('C-1', 'Cliente Um', '11.444.777/0001-61', ?)", True, id)
         frm.botaoProcurar.PerformClick()
         Escolher(id)
         Assert.Equal("João", frm.txtNome.Text)
+        Assert.Equal("Cliente Um", CType(frm.Controls.Find("lvClientes", True)(0), ListView).Items(0).SubItems(2).Text)
         frm.botaoExcluir.PerformClick()
         Assert.Equal(0L, Valor("SELECT COUNT(*) FROM `contatos`"))
     End Sub
