@@ -224,6 +224,12 @@ Public Class CadastrosTests
         Assert.False(principal.MenuCadastroDeClientes.Enabled)
         Assert.False(principal.MenuFaturas.Enabled)
         Assert.False(principal.menuManutencao.Enabled)
+        principal.MenuCadastroDeContatos.PerformClick()
+        Dim contatos = Aberta(Of frmCadastroContatos)()
+        contatos.txtNome.Text = "Pedro"
+        contatos.botaoSalvar.PerformClick()
+        Assert.Contains("Sua conta é limitada!" & vbCrLf & vbCrLf & "Você não pode efetuar alterações no cadastro de contatos.", Mensagens)
+        Assert.Equal(0L, Valor("SELECT COUNT(*) FROM `contatos`"))
     End Sub
 
     <Fact>
