@@ -1,5 +1,3 @@
-Imports ADODB
-
 Public Class frmConfiguracoesEdit
 
     Public novoParametro As Boolean ' True: inclusão de um parâmetro novo; False: alteração de `parametro`

@@ -1,5 +1,3 @@
-Imports ADODB
-
 Public Class frmPesquisa
 
     Public pFormOrigem As Object ' Formulário que abriu a pesquisa
