@@ -35,16 +35,72 @@ Public Class FaturasTests
         item.btOk.PerformClick()
     End Sub
 
+    ' Primeiro campo da primeira linha da consulta (Nothing sem linhas)
+    Private Shared Function Valor(ByVal sql As String, ByVal ParamArray parametros() As Object) As Object
+        Dim rs As New ADODB.Recordset
+        If Not modDatabase.Consultar(sql, rs, parametros) OrElse rs.RecordCount = 0 Then Return Nothing
+        Return rs.Fields(0).Value
+    End Function
+
+    Private Shared Sub DuploClique(ByVal lista As ListView, ByVal indice As Integer)
+        lista.Items(indice).Selected = True
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(lista, {EventArgs.Empty})
+    End Sub
+
     <Fact>
     Public Sub GerarFaturaComItensCalculoSalvarLocalizarECancelar()
         Dim principal = Entrar()
         Responder(MsgBoxResult.Yes)
         NovoCliente(principal)
         Dim frm = NovaFatura(principal, "100", "10")
-        Console.WriteLine(String.Join(" | ", Mensagens))
-        Assert.Equal(1, frm.lvComposicao.Items.Count)
+        frm.dtpCompetencia.Value = New Date(2011, 2, 1)
         Assert.Equal("136,36", frm.lvComposicao.Items(0).SubItems(1).Text)
-        Assert.Equal("1.136,36", frm.txtValorTotal.Text)
+
+        ' altera o item (duplo clique), inclui um desconto e o remove
+        DuploClique(frm.lvComposicao, 0)
+        Dim item = Aberta(Of frmAddItemFatura)()
+        Assert.Equal("100", item.txtQuantidade.Text)
+        Assert.StartsWith("6251 - ", item.cmbCfop.Text)
+        item.txtQuantidade.Text = "200"
+        item.btOk.PerformClick()
+        IncluirItem(frm, "1", "-100")
+        Assert.Equal("-100,00", frm.lvComposicao.Items(1).SubItems(2).Text)
+        frm.lvComposicao.Items(1).Selected = True
+        frm.btRemItemFatura.PerformClick()
+        Assert.Equal(1, frm.lvComposicao.Items.Count)
+
+        ' ICMS de SP (12%) por dentro, retenções com IRRF de 1,2% e três parcelas (regra 2: 20, 30 e 10)
+        frm.btCalcular.PerformClick()
+        Assert.Equal("2.272,73", frm.txtValorTotal.Text)
+        Assert.Equal("272,73", frm.txtValorIcms.Text)
+        Assert.Equal("132,95", frm.lvRetencao.Items(4).SubItems(1).Text)
+        Assert.Equal({"20/03/2011 757,58", "30/03/2011 757,58", "10/04/2011 757,57"}, frm.lvParcelas.Items.Cast(Of ListViewItem).Select(Function(p) p.SubItems(1).Text & " " & p.SubItems(2).Text))
+
+        frm.botaoSalvar.PerformClick()
+        Assert.Contains("Nova fatura criada com sucesso!", Mensagens)
+        Assert.Equal(2272.73D, Valor("SELECT `valor_total` FROM `faturas` WHERE `id_fatura` = 1 AND `mes_fatura` = 2 AND `valor_pis` = 13 AND `valor_cofins` = 60"))
+        Assert.Equal(3L, Valor("SELECT COUNT(*) FROM `parcelas` WHERE `id_fatura` = 1 AND `data_vencimento` IN ('2011-03-20', '2011-03-30', '2011-04-10')"))
+
+        ' F3 lista as faturas; a escolhida volta ao cadastro
+        frm.botaoProcurar.PerformClick()
+        Assert.False(frm.Enabled)
+        Dim localizar = Aberta(Of frmLocalizarFaturas)()
+        Assert.Equal("Cliente Teste Ltda", localizar.lvFaturas.Items(0).SubItems(3).Text)
+        localizar.botaoSelecionar.PerformClick()
+        Assert.True(frm.Enabled)
+        Assert.Equal("001", frm.txtNumFatura.Text)
+        Assert.Equal("Energia [NrContrato]", frm.lvComposicao.Items(0).Text)
+
+        ' cancelamento com motivo
+        AoAbrir(Sub(f)
+                    CType(f, frmMotivoCancelamento).txtMotivo.Text = "Erro de digitação"
+                    f.BeginInvoke(Sub() CType(f, frmMotivoCancelamento).btOk.PerformClick())
+                End Sub)
+        frm.botaoCancelar.PerformClick()
+        Assert.Contains("Fatura cancelada com sucesso!", Mensagens)
+        Assert.True(frm.Enabled)
+        Assert.Equal("S", Valor("SELECT `cancelada` FROM `faturas` WHERE `id_fatura` = 1"))
+        Assert.Equal("Erro de digitação", Valor("SELECT `motivo` FROM `cancelamentos` WHERE `id_fatura` = 1 AND `id_parcela` = 0"))
     End Sub
 
 End Class
