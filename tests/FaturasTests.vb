@@ -10,8 +10,8 @@ Public Class FaturasTests
 
     ' Cliente de SP (fora do estado da empresa, GO) que recolhe ICMS, com retenção 1
     Private Shared Function NovoCliente(ByVal principal As frmPrincipal) As Integer
-        modDatabase.Executar("INSERT INTO `clientes` (`nome`, `cnpj`, `ie`, `contrato`, `endereco`, `numero`, `bairro`, `cep`, `municipio`, `cod_municipio`, `uf`, `retencao`, `icms`) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", True,
-                             "Cliente Teste Ltda", "22.333.444/0001-55", "123456", "CT-01", "Rua A", "10", "Centro", "01000-000", "São Paulo", 3550308, "SP", 1, 1)
+        modDatabase.Executar("INSERT INTO `clientes` (`nome`, `cnpj`, `ie`, `contrato`, `endereco`, `numero`, `complemento`, `bairro`, `cep`, `municipio`, `cod_municipio`, `uf`, `retencao`, `icms`) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", True,
+                             "Cliente Teste Ltda", "22.333.444/0001-55", "123456", "CT-01", "Rua A", "10", "", "Centro", "01000-000", "São Paulo", 3550308, "SP", 1, 1)
         setConfig("aliquota.icms.sp", "12")
         Return 1
     End Function
@@ -45,6 +45,13 @@ Public Class FaturasTests
     Private Shared Sub DuploClique(ByVal lista As ListView, ByVal indice As Integer)
         lista.Items(indice).Selected = True
         GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(lista, {EventArgs.Empty})
+    End Sub
+
+    ' Fatura de 100 x 10,00 (mais ICMS) do mês corrente gravada pela tela, com três parcelas
+    Private Shared Sub FaturaGravada(ByVal principal As frmPrincipal)
+        Dim frm = NovaFatura(principal, "100", "10")
+        frm.botaoSalvar.PerformClick()
+        frm.Close()
     End Sub
 
     <Fact>
@@ -101,6 +108,32 @@ Public Class FaturasTests
         Assert.True(frm.Enabled)
         Assert.Equal("S", Valor("SELECT `cancelada` FROM `faturas` WHERE `id_fatura` = 1"))
         Assert.Equal("Erro de digitação", Valor("SELECT `motivo` FROM `cancelamentos` WHERE `id_fatura` = 1 AND `id_parcela` = 0"))
+    End Sub
+
+    <Fact>
+    Public Sub GerarArquivoDaNFeDasFaturasMarcadas()
+        Dim principal = Entrar()
+        Responder(MsgBoxResult.Yes)
+        NovoCliente(principal)
+        modDatabase.Executar("INSERT INTO `cod_uf_municipio` (`cod_uf`, `uf`, `cod_municipio`, `nome_municipio`) VALUES (52, 'GO', 5208707, 'Goiânia'), (35, 'SP', 3550308, 'São Paulo')", True)
+        FaturaGravada(principal)
+        Dim pasta = IO.Path.Combine(IO.Path.GetTempPath(), "nfe_" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(pasta)
+
+        principal.MenuFaturasGerarNFe.PerformClick()
+        Dim frm = Aberta(Of frmExportarNFe)()
+        frm.btAnalisar.PerformClick()
+        Assert.Equal(1, frm.lvFaturas.CheckedItems.Count)
+        frm.txtCaminhoTxt.Text = pasta
+        frm.botaoExportar.PerformClick()
+        Assert.Contains("Arquivo exportado com sucesso!", Mensagens)
+
+        Dim linhas = IO.File.ReadAllLines(IO.Directory.GetFiles(pasta).Single())
+        Assert.Equal("NOTAFISCAL|1|", linhas(0))
+        Assert.StartsWith("B|52||Venda de Energia Eletrica|1|55|1|1|", linhas(2))
+        Assert.Contains(linhas, Function(l) l.StartsWith("I|1||Energia CT-01|27160000||6251|MWh|100.0000|10.0000|1000.00|"))
+        Assert.Contains(linhas, Function(l) l.StartsWith("N05|0|30|5|||1136.36|12.00|136.36|"))
+        Assert.Equal(pasta, My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Contoso Ltda\" & nomeSistema, "CaminhoNFe" & firstToUpper(Mid(mySqlDataBase, 6)), ""))
     End Sub
 
 End Class
