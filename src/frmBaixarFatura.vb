@@ -70,8 +70,8 @@ Public Class frmBaixarFatura
             If Not IsDBNull(rs.Fields("retencao").Value) Then
                 If rs.Fields("retencao").Value > 0 Then
                     chkRetencao.Checked = True
-                    ' id_retencao decides three things: which IRRF rate is shown (1 or any other),
-                    ' whether ticking recalculates taxes, and whether impostos rows are written.
+                    ' id_retencao decides which IRRF rate is shown (1 or any other) and whether
+                    ' ticking recalculates taxes.
                     id_retencao = CInt(rs.Fields("retencao").Value)
                 Else
                     chkRetencao.Checked = False
@@ -235,8 +235,8 @@ Public Class frmBaixarFatura
                 strSql = strSql & "AND `id_fatura` = " & listFaturas.Items(I).SubItems(0).Text & " "
                 Call Executar(strSql, True)
 
-                ' This depends on id_retencao, not on chkRetencao.
-                If id_retencao > 0 Then
+                ' Tax rows only when the retention was deducted above (chkRetencao).
+                If chkRetencao.Checked = True Then
                     Call GravarImpostos(CDbl(listFaturas.Items(I).SubItems(0).Text), CDbl(listFaturas.Items(I).SubItems(2).Text), CDbl(listFaturas.Items(I).SubItems(4).Text), id_retencao)
                 End If
 

@@ -8,13 +8,13 @@ Public Class FaturasTests
         Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.DefaultThreadCurrentCulture
     End Sub
 
-    ' Cliente de SP (fora do estado da empresa, GO) que recolhe ICMS, com retenção 1
-    Private Shared Function NovoCliente(ByVal principal As frmPrincipal) As Integer
+    ' Cliente de SP (fora do estado da empresa, GO) que recolhe ICMS, com retenção 1, e o banco 001
+    Private Shared Sub NovoCliente()
         modDatabase.Executar("INSERT INTO `clientes` (`nome`, `cnpj`, `ie`, `contrato`, `endereco`, `numero`, `complemento`, `bairro`, `cep`, `municipio`, `cod_municipio`, `uf`, `retencao`, `icms`) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", True,
                              "Cliente Teste Ltda", "22.333.444/0001-55", "123456", "CT-01", "Rua A", "10", "", "Centro", "01000-000", "São Paulo", 3550308, "SP", 1, 1)
         setConfig("aliquota.icms.sp", "12")
-        Return 1
-    End Function
+        modDatabase.Executar("INSERT INTO `bancos` (`id`, `nome`, `agencia`, `conta`, `digito`, `final_conta_contabil`) VALUES ('001', 'Banco do Brasil', '1234', '5678', '9', '00.001')", True)
+    End Sub
 
     ' Abre Gerar Faturas, escolhe o cliente como a pesquisa faria e inclui um item
     Private Shared Function NovaFatura(ByVal principal As frmPrincipal, ByVal quantidade As String, ByVal valorUnitario As String) As frmCadastroFaturas
@@ -58,7 +58,7 @@ Public Class FaturasTests
     Public Sub GerarFaturaComItensCalculoSalvarLocalizarECancelar()
         Dim principal = Entrar()
         Responder(MsgBoxResult.Yes)
-        NovoCliente(principal)
+        NovoCliente()
         Dim frm = NovaFatura(principal, "100", "10")
         frm.dtpCompetencia.Value = New Date(2011, 2, 1)
         Assert.Equal("136,36", frm.lvComposicao.Items(0).SubItems(1).Text)
@@ -114,7 +114,7 @@ Public Class FaturasTests
     Public Sub GerarArquivoDaNFeDasFaturasMarcadas()
         Dim principal = Entrar()
         Responder(MsgBoxResult.Yes)
-        NovoCliente(principal)
+        NovoCliente()
         modDatabase.Executar("INSERT INTO `cod_uf_municipio` (`cod_uf`, `uf`, `cod_municipio`, `nome_municipio`) VALUES (52, 'GO', 5208707, 'Goiânia'), (35, 'SP', 3550308, 'São Paulo')", True)
         FaturaGravada(principal)
         Dim pasta = IO.Path.Combine(IO.Path.GetTempPath(), "nfe_" & Guid.NewGuid().ToString("N"))
@@ -134,6 +134,56 @@ Public Class FaturasTests
         Assert.Contains(linhas, Function(l) l.StartsWith("I|1||Energia CT-01|27160000||6251|MWh|100.0000|10.0000|1000.00|"))
         Assert.Contains(linhas, Function(l) l.StartsWith("N05|0|30|5|||1136.36|12.00|136.36|"))
         Assert.Equal(pasta, My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Contoso Ltda\" & nomeSistema, "CaminhoNFe" & firstToUpper(Mid(mySqlDataBase, 6)), ""))
+    End Sub
+
+    <Fact>
+    Public Sub BaixarParcelasComESemRetencao()
+        Dim principal = Entrar()
+        Responder(MsgBoxResult.Yes)
+        NovoCliente()
+        FaturaGravada(principal)
+
+        principal.MenuFaturasBaixaManual.PerformClick()
+        Dim frm = Aberta(Of frmBaixarFatura)()
+        For Each comRetencao In {True, False}
+            CallByName(frm, "LocalizarCliente", CallType.Method, "1")
+            frm.chkRetencao.Checked = comRetencao
+            frm.btAnalisar.PerformClick()
+            CType(frm.Controls.Find("listFaturas", True)(0), ListView).Items(0).Checked = True
+            CallByName(frm, "LocalizarBanco", CallType.Method, "001")
+            frm.btBaixar.PerformClick()
+        Next
+        Assert.Equal(2, Mensagens.Where(Function(m) m = "Processo concluído!").Count)
+
+        ' parcela A (378,79) com retenção de 22,16; parcela B sem retenção
+        Assert.Equal(356.63D, Valor("SELECT `valor_pago` FROM `parcelas` WHERE `id_fatura` = 1 AND `id_parcela` = 1 AND `valor_retido` = 22.16 AND `id_banco` = '001' AND `conta_contabil` = '00.001'"))
+        Assert.Equal(378.79D, Valor("SELECT `valor_pago` FROM `parcelas` WHERE `id_fatura` = 1 AND `id_parcela` = 2 AND `valor_retido` = 0 AND NOT ISNULL(`data_pagamento`)"))
+        Assert.Equal(22.16D, Valor("SELECT SUM(`valor`) FROM `impostos` WHERE `id_fatura` = 1 AND `id_parcela` = 1"))
+        Assert.Equal(0L, Valor("SELECT COUNT(*) FROM `impostos` WHERE `id_parcela` = 2"))
+    End Sub
+
+    <Fact>
+    Public Sub CancelarBaixaDeUmaParcelaPaga()
+        Dim principal = Entrar()
+        Responder(MsgBoxResult.Yes)
+        NovoCliente()
+        FaturaGravada(principal)
+        modDatabase.Executar("UPDATE `parcelas` SET `data_pagamento` = '2026-12-10', `valor_pago` = 356.63, `valor_retido` = 22.16, `id_banco` = '001' WHERE `id_fatura` = 1 AND `id_parcela` = 1", True)
+        modDatabase.Executar("INSERT INTO `impostos` (`id_fatura`, `id_parcela`, `id_cliente`, `descricao`, `valor`) VALUES (1, 1, 1, 'COFINS', 11.36)", True)
+
+        principal.MenuFaturasCancelamentoDeBaixas.PerformClick()
+        Dim frm = Aberta(Of frmCancelarBaixas)()
+        CallByName(frm, "LocalizarCliente", CallType.Method, "1")
+        frm.btLocalizar.PerformClick()
+        Assert.Equal(1, frm.listFaturas.Items.Count)
+        frm.listFaturas.Items(0).Checked = True
+        Assert.Equal("356,63", frm.txtValorTotal.Text)
+        frm.txtMotivo.Text = "Pagamento em duplicidade"
+        frm.btCancelarBaixar.PerformClick()
+
+        Assert.Equal(0L, Valor("SELECT COUNT(*) FROM `parcelas` WHERE NOT ISNULL(`data_pagamento`) OR `valor_pago` <> 0"))
+        Assert.Equal(0L, Valor("SELECT COUNT(*) FROM `impostos`"))
+        Assert.Equal(356.63D, Valor("SELECT `valor_pago` FROM `cancelamentos` WHERE `id_fatura` = 1 AND `id_parcela` = 1 AND `data_pagamento` = '2026-12-10' AND `id_banco` = '001' AND `motivo` = 'Pagamento em duplicidade'"))
     End Sub
 
 End Class
