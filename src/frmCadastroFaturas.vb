@@ -170,9 +170,10 @@ Public Class frmCadastroFaturas
                 txtNumFatura.Text = Format(rsFatura.Fields("id_fatura").Value, "000")
                 txtNFe.Text = IIf(IsDBNull(rsFatura.Fields("id_nfe").Value), "", rsFatura.Fields("id_nfe").Value)
                 ' The text is day/month/year, so the parse assumes a culture that reads the day
-                ' first. Setting this value also runs the December/January rule in
-                ' dtpCompetencia_ValueChanged.
-                dtpCompetencia.Value = CDate("01/" & rsFatura.Fields("mes_fatura").Value & "/" & rsFatura.Fields("ano_fatura").Value)
+                ' first. dtpAtual takes the value first, so the December/January rule in
+                ' dtpCompetencia_ValueChanged (meant for the spin) leaves the year as stored.
+                dtpAtual.Value = CDate("01/" & rsFatura.Fields("mes_fatura").Value & "/" & rsFatura.Fields("ano_fatura").Value)
+                dtpCompetencia.Value = dtpAtual.Value
                 dtpDataEmissao.Value = CDate(rsFatura.Fields("data_emissao").Value.ToString)
                 txtIdCliente.Text = rsFatura.Fields("id_cliente").Value
                 txtAliquotaIcms.Text = IIf(IsDBNull(rsFatura.Fields("aliquota_icms").Value), 0, rsFatura.Fields("aliquota_icms").Value)
@@ -534,6 +535,14 @@ Public Class frmCadastroFaturas
 
     Private Sub botaoSalvar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles botaoSalvar.Click
 
+        If txtIdCliente.Text.Trim = "" Or txtRazaoSocial.Text.Trim = "" Then
+            MsgBox("Por favor, selecione um cliente.", vbExclamation)
+            Exit Sub
+        ElseIf lvComposicao.Items.Count = 0 Then
+            MsgBox("Por favor, inclua ao menos um item na fatura.", vbExclamation)
+            Exit Sub
+        End If
+
         'Se a fatura já possuir parcelas pagas ou canceladas, a fatura não pode 
         'ser modificada (essa checagem é feita na função faturaTravada)
 
@@ -729,6 +738,7 @@ Public Class frmCadastroFaturas
 
         txtNumFatura.Text = ""
         txtNFe.Text = ""
+        dtpAtual.Value = DateSerial(Year(Now), Month(Now), 1)
         dtpCompetencia.Value = DateSerial(Year(Now), Month(Now), 1)
         dtpDataEmissao.Value = Now
 

@@ -186,4 +186,59 @@ Public Class FaturasTests
         Assert.Equal(356.63D, Valor("SELECT `valor_pago` FROM `cancelamentos` WHERE `id_fatura` = 1 AND `id_parcela` = 1 AND `data_pagamento` = '2026-12-10' AND `id_banco` = '001' AND `motivo` = 'Pagamento em duplicidade'"))
     End Sub
 
+    <Fact>
+    Public Sub FaturaComParcelaPagaNaoPodeSerAlteradaNemCancelada()
+        Dim principal = Entrar()
+        Responder(MsgBoxResult.Yes)
+        NovoCliente()
+        FaturaGravada(principal)
+        modDatabase.Executar("UPDATE `parcelas` SET `valor_pago` = 100 WHERE `id_fatura` = 1 AND `id_parcela` = 1", True)
+
+        principal.MenuFaturas_GerarFaturas.PerformClick()
+        Dim frm = Aberta(Of frmCadastroFaturas)()
+        frm.localizarFatura(1)
+        frm.txtNFe.Text = "99"
+        frm.botaoSalvar.PerformClick()
+        frm.botaoCancelar.PerformClick()
+
+        Assert.Contains(Mensagens, Function(m) m.StartsWith("A fatura não pode sofrer alterações") And m.Contains("* Uma ou mais parcelas já foram quitadas."))
+        Assert.Contains(Mensagens, Function(m) m.StartsWith("A fatura não pode ser cancelada"))
+        Assert.Equal("N", Valor("SELECT `cancelada` FROM `faturas` WHERE `id_fatura` = 1 AND `id_nfe` = 1"))
+    End Sub
+
+    <Fact>
+    Public Sub SalvarSemClienteOuSemItemMostraAMensagemENaoGravaNada()
+        Dim principal = Entrar()
+        Responder(MsgBoxResult.Yes)
+        NovoCliente()
+        FaturaGravada(principal)
+
+        principal.MenuFaturas_GerarFaturas.PerformClick()
+        Dim frm = Aberta(Of frmCadastroFaturas)()
+        frm.botaoSalvar.PerformClick()
+        Assert.Contains("Por favor, selecione um cliente.", Mensagens)
+        CallByName(frm, "LocalizarCliente", CallType.Method, "1")
+        frm.botaoSalvar.PerformClick()
+        Assert.Contains("Por favor, inclua ao menos um item na fatura.", Mensagens)
+
+        Assert.Equal(1L, Valor("SELECT COUNT(*) FROM `faturas`"))
+        Assert.Equal(1L, Valor("SELECT COUNT(*) FROM `faturas_itens` WHERE `id_fatura` = 1"))
+        Assert.Equal(3L, Valor("SELECT COUNT(*) FROM `parcelas`"))
+    End Sub
+
+    <Fact>
+    Public Sub LocalizarFaturaDeJaneiroDepoisDeUmaDeDezembroMantemACompetencia()
+        Dim principal = Entrar()
+        NovoCliente()
+        modDatabase.Executar("INSERT INTO `faturas` (`id_fatura`, `id_nfe`, `id_cliente`, `mes_fatura`, `ano_fatura`, `data_emissao`) VALUES (1, 1, 1, 12, 2026, '2026-12-01'), (2, 2, 1, 1, 2026, '2026-01-05')", True)
+
+        principal.MenuFaturas_GerarFaturas.PerformClick()
+        Dim frm = Aberta(Of frmCadastroFaturas)()
+        frm.localizarFatura(1)
+        frm.localizarFatura(2)
+        Assert.Equal(New Date(2026, 1, 1), frm.dtpCompetencia.Value.Date)
+        frm.botaoNova.PerformClick()
+        Assert.Equal(DateSerial(Now.Year, Now.Month, 1), frm.dtpCompetencia.Value.Date)
+    End Sub
+
 End Class
