@@ -691,8 +691,9 @@ Public Class frmCadastroFaturas
 
         ' lvParcelas must hold one row per installment, in A, B, C order, as geraParcelas builds
         ' it for the current state of chkParcelaUnica. Row intCont - 1 supplies the due date from
-        ' SubItems(1) and the value from SubItems(2), so Calcular has to run again after that box
-        ' changes.
+        ' SubItems(1) and the value from SubItems(2); when that box changed after the last
+        ' calculation, the rows are generated again here.
+        If lvParcelas.Items.Count <> IIf(chkParcelaUnica.Checked, 1, 3) Then geraParcelas(txtValorTotal.Text)
         For intCont = 1 To IIf(chkParcelaUnica.Checked, 1, 3)
 
             strSql = "INSERT INTO `parcelas` SET "

@@ -241,4 +241,18 @@ Public Class FaturasTests
         Assert.Equal(DateSerial(Now.Year, Now.Month, 1), frm.dtpCompetencia.Value.Date)
     End Sub
 
+    <Fact>
+    Public Sub ParcelaUnicaMarcadaDepoisDoCalculoGravaUmaParcelaComOTotal()
+        Dim principal = Entrar()
+        Responder(MsgBoxResult.Yes)
+        NovoCliente()
+        Dim frm = NovaFatura(principal, "100", "10")
+        frm.chkParcelaUnica.Checked = True
+        frm.botaoSalvar.PerformClick()
+
+        ' regra 2 de vencimento: parcela única no dia 15 do mês seguinte à competência
+        Assert.Equal(1136.36D, Valor("SELECT `valor_parcela` FROM `parcelas` WHERE `id_fatura` = 1 AND `id_parcela` = 1 AND `data_vencimento` = ?", DateSerial(Now.Year, Now.Month + 1, 15)))
+        Assert.Equal(1L, Valor("SELECT COUNT(*) FROM `parcelas`"))
+    End Sub
+
 End Class
