@@ -100,6 +100,7 @@ Public Module Ambiente
     End Sub
 
     Private Sub Atender(ByVal sender As Object, ByVal e As EventArgs)
+        atendidas.RemoveWhere(Function(f) Not f.Visible) ' uma janela modal reaproveitada (instância padrão) é atendida de novo
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
             If atendidas.Contains(f) OrElse Not f.Visible Then Continue For
             If f.GetType().Name = "MessageBoxForm" Then

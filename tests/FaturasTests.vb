@@ -70,6 +70,12 @@ Public Class FaturasTests
         Assert.StartsWith("6251 - ", item.cmbCfop.Text)
         item.txtQuantidade.Text = "200"
         item.btOk.PerformClick()
+        frm.btAddItemFatura.PerformClick()
+        item = Aberta(Of frmAddItemFatura)()
+        item.cmbCfop.SelectedIndex = item.cmbCfop.FindString("6000 - ")
+        item.btOk.PerformClick()
+        Assert.Contains("Por favor, selecione um CFOP válido.", Mensagens)
+        item.Close()
         IncluirItem(frm, "1", "-100")
         Assert.Equal("-100,00", frm.lvComposicao.Items(1).SubItems(2).Text)
         frm.lvComposicao.Items(1).Selected = True
@@ -88,9 +94,12 @@ Public Class FaturasTests
         Assert.Equal(2272.73D, Valor("SELECT `valor_total` FROM `faturas` WHERE `id_fatura` = 1 AND `mes_fatura` = 2 AND `valor_pis` = 13 AND `valor_cofins` = 60"))
         Assert.Equal(3L, Valor("SELECT COUNT(*) FROM `parcelas` WHERE `id_fatura` = 1 AND `data_vencimento` IN ('2011-03-20', '2011-03-30', '2011-04-10')"))
 
-        ' F3 lista as faturas; a escolhida volta ao cadastro
+        ' F3 lista as faturas; fechar sem escolher ou escolher uma reabilita o cadastro
         frm.botaoProcurar.PerformClick()
         Assert.False(frm.Enabled)
+        Aberta(Of frmLocalizarFaturas)().botaoFechar.PerformClick()
+        Assert.True(frm.Enabled)
+        frm.botaoProcurar.PerformClick()
         Dim localizar = Aberta(Of frmLocalizarFaturas)()
         Assert.Equal("Cliente Teste Ltda", localizar.lvFaturas.Items(0).SubItems(3).Text)
         localizar.botaoSelecionar.PerformClick()
@@ -98,13 +107,26 @@ Public Class FaturasTests
         Assert.Equal("001", frm.txtNumFatura.Text)
         Assert.Equal("Energia [NrContrato]", frm.lvComposicao.Items(0).Text)
 
-        ' cancelamento com motivo
+        ' o motivo é obrigatório; desistir reabilita o cadastro; o motivo começa vazio a cada vez
         AoAbrir(Sub(f)
+                    CType(f, frmMotivoCancelamento).txtMotivo.Text = " "
+                    f.BeginInvoke(Sub()
+                                      CType(f, frmMotivoCancelamento).btOk.PerformClick()
+                                      CType(f, frmMotivoCancelamento).btCancelar.PerformClick()
+                                  End Sub)
+                End Sub)
+        frm.botaoCancelar.PerformClick()
+        Assert.Contains("Por favor, informe o motivo do cancelamento.", Mensagens)
+        Assert.True(frm.Enabled)
+        Dim motivoAoAbrir As String = Nothing
+        AoAbrir(Sub(f)
+                    motivoAoAbrir = CType(f, frmMotivoCancelamento).txtMotivo.Text
                     CType(f, frmMotivoCancelamento).txtMotivo.Text = "Erro de digitação"
                     f.BeginInvoke(Sub() CType(f, frmMotivoCancelamento).btOk.PerformClick())
                 End Sub)
         frm.botaoCancelar.PerformClick()
         Assert.Contains("Fatura cancelada com sucesso!", Mensagens)
+        Assert.Equal("", motivoAoAbrir)
         Assert.True(frm.Enabled)
         Assert.Equal("S", Valor("SELECT `cancelada` FROM `faturas` WHERE `id_fatura` = 1"))
         Assert.Equal("Erro de digitação", Valor("SELECT `motivo` FROM `cancelamentos` WHERE `id_fatura` = 1 AND `id_parcela` = 0"))
