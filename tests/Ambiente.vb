@@ -27,7 +27,6 @@ Public Module Ambiente
     Public Function Entrar(Optional ByVal login As String = "admin", Optional ByVal senha As String = "admin") As frmPrincipal
         FecharTudo()
         Vigiar()
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("pt-BR") ' como nas máquinas dos usuários (máscaras, "0,65")
         RecriarBanco()
         GravarConexaoMySql("localhost", PortaBanco, "fatg3", "fatg3")
         Dim frm As frmLogin = Global.WelroRa.NET.My.MyProject.Forms.frmLogin
@@ -104,7 +103,7 @@ Public Module Ambiente
     End Sub
 
     Private Sub Atender(ByVal sender As Object, ByVal e As EventArgs)
-        atendidas.RemoveWhere(Function(f) Not f.Visible) ' um diálogo reaproveitado (SaveFileDialog) volta a ser atendido ao reabrir
+        atendidas.RemoveWhere(Function(f) Not f.Visible) ' uma janela reaproveitada (diálogo, instância padrão) é atendida de novo ao reabrir
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
             If atendidas.Contains(f) OrElse Not f.Visible Then Continue For
             If f.GetType().Name = "MessageBoxForm" Then

@@ -4,6 +4,8 @@
 Module Executar
     Function Main(ByVal args As String()) As Integer
         Dim passaram, falharam As Integer
+        ' Como nas máquinas dos usuários: números e datas no formato brasileiro (1.234,56 e dd/MM/yyyy)
+        Globalization.CultureInfo.DefaultThreadCurrentCulture = New Globalization.CultureInfo("pt-BR")
         Dim fim As New Threading.ManualResetEvent(False)
         Using runner = Xunit.Runners.AssemblyRunner.WithoutAppDomain(GetType(Executar).Assembly.Location)
             runner.OnTestPassed = Sub(i) passaram += 1
