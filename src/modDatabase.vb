@@ -95,4 +95,32 @@ Module modDatabase
         Return 0
     End Function
 
+    ' Function - ExecutarClienteMySql
+    ' Description - Executa um cliente do MariaDB/MySQL (mysqldump, mysql) com os parâmetros da conexão atual,
+    '               lendo a entrada do arquivo dado (se houver); retorna "" se concluído ou a mensagem de erro
+    Public Function ExecutarClienteMySql(ByVal programa As String, ByVal argumentos As String, Optional ByVal arquivoEntrada As String = "") As String
+        Dim psi As New ProcessStartInfo(programa, "--protocol=TCP --host=""" & mySqlHostName & """ --port=" & IIf(mySqlPort = "", "3306", mySqlPort) & " --user=""" & mySqlUserName & """ " & argumentos)
+        psi.UseShellExecute = False
+        psi.CreateNoWindow = True
+        psi.RedirectStandardInput = arquivoEntrada <> ""
+        psi.RedirectStandardError = True
+        psi.EnvironmentVariables("MYSQL_PWD") = mySqlPassWord
+        Try
+            Using p As Process = Process.Start(psi)
+                Dim erros = p.StandardError.ReadToEndAsync()
+                If arquivoEntrada <> "" Then
+                    Using entrada As IO.Stream = IO.File.OpenRead(arquivoEntrada)
+                        entrada.CopyTo(p.StandardInput.BaseStream)
+                    End Using
+                    p.StandardInput.Close()
+                End If
+                p.WaitForExit()
+                If p.ExitCode <> 0 Then Return erros.Result.Trim()
+            End Using
+        Catch ex As Exception
+            Return ex.Message
+        End Try
+        Return ""
+    End Function
+
 End Module
