@@ -714,7 +714,7 @@ Public Class frmPrincipal
                 frmAtualizacaoAutomatica.ExecutarAtualizacao()
 
                 ''Finalizando o processo que faz a verificação da internet.
-                threadAutoUpdate.Abort()
+                If threadAutoUpdate IsNot Nothing Then threadAutoUpdate.Abort()
             End If
 
         ElseIf status = "N" Then

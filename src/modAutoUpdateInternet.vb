@@ -76,12 +76,8 @@ Module modAutoUpdateInternet
     End Sub
 
     Sub VerificaAtualizacao()
-        Dim remUpdateFile As String
         Dim linhasUpdateFile() As String
         Dim linha As String
-        Dim arrayLinha() As String
-        Dim dateLocal As DateTime
-        Dim versaoMobile() As String
 
         Dim bAtualizacaoDisp As Boolean = False
 
@@ -102,26 +98,8 @@ Module modAutoUpdateInternet
         Catch
         End Try
 
-        remUpdateFile = ""
         For Each linha In linhasUpdateFile
-            arrayLinha = linha.Split(";"c)
-            remUpdateFile = arrayLinha(0)
-            versaoMobile = arrayLinha(1).Split("."c)
-            dateLocal = arrayLinha(2)
-
-            If File.Exists(My.Application.Info.DirectoryPath + "\" + remUpdateFile) Then
-                If versaoMobile(0) = "0" And versaoMobile(1) = "0" And versaoMobile(2) = "0" And versaoMobile(3) = "0" Then
-                    ' pré formatação da versão inicial
-                    If dateLocal >= File.GetLastWriteTimeUtc(My.Application.Info.DirectoryPath + "\" + remUpdateFile) Then
-                        bAtualizacaoDisp = True
-                    End If
-                ElseIf arrayLinha(1) > modAutoUpdateInternet.GetFileVersion(My.Application.Info.DirectoryPath + "\" + remUpdateFile) Then
-                    bAtualizacaoDisp = True
-                End If
-            Else
-                bAtualizacaoDisp = True
-            End If
-
+            If ArquivoDesatualizado(linha) Then bAtualizacaoDisp = True
         Next
 
         If bAtualizacaoDisp = True Then
@@ -131,6 +109,28 @@ Module modAutoUpdateInternet
         End If
 
     End Sub
+
+    ' Function - ArquivoDesatualizado
+    ' Description - Indica se o arquivo de uma linha do update.dat (nome;versão;data) falta no programa ou é mais novo que o dele
+    Function ArquivoDesatualizado(ByVal linha As String) As Boolean
+        Dim arrayLinha() As String = linha.Split(";"c)
+        Dim remUpdateFile As String = arrayLinha(0)
+        Dim versaoMobile() As String = arrayLinha(1).Split("."c)
+        Dim dateLocal As DateTime = arrayLinha(2)
+
+        If File.Exists(My.Application.Info.DirectoryPath + "\" + remUpdateFile) Then
+            If versaoMobile(0) = "0" And versaoMobile(1) = "0" And versaoMobile(2) = "0" And versaoMobile(3) = "0" Then
+                ' pré formatação da versão inicial
+                If dateLocal >= File.GetLastWriteTimeUtc(My.Application.Info.DirectoryPath + "\" + remUpdateFile) Then
+                    ArquivoDesatualizado = True
+                End If
+            ElseIf arrayLinha(1) > modAutoUpdateInternet.GetFileVersion(My.Application.Info.DirectoryPath + "\" + remUpdateFile) Then
+                ArquivoDesatualizado = True
+            End If
+        Else
+            ArquivoDesatualizado = True
+        End If
+    End Function
 
 #End Region
 

@@ -111,7 +111,7 @@ Module modAutoUpdateLan
         End If
     End Sub
 
-    Private Function NomeArquivoValido(ByVal nome As String) As Boolean
+    Friend Function NomeArquivoValido(ByVal nome As String) As Boolean
         ' aceita apenas um nome de arquivo simples, sem diretórios nem caracteres especiais do lote
         If String.IsNullOrEmpty(nome) Then Return False
         If nome.IndexOfAny(Path.GetInvalidFileNameChars()) >= 0 Then Return False
