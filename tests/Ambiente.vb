@@ -54,7 +54,7 @@ Public Module Ambiente
     Public Sub EscolherArquivo(ByVal caminho As String)
         AoAbrir(Sub(f)
                     Dim dialogo As FileDialog = CType(f.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f), FileDialog)
-                    If dialogo Is Nothing Then
+                    If dialogo IsNot Nothing Then
                         For Each c In Controles(f).OfType(Of ComboBox)()
                             c.Text = caminho
                         Next
