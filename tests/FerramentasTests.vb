@@ -105,10 +105,10 @@ Public Class FerramentasTests
         End While
     End Sub
 
-    ' Function - Servidor
-    ' Description - Servidor de atualização local (loopback) com os arquivos dados em /<assembly>/; aponta strRemotePath para ele
     Private ReadOnly pedidos As New List(Of String)
 
+    ' Function - Servidor
+    ' Description - Servidor de atualização local (loopback) com os arquivos dados em /<assembly>/; aponta strRemotePath para ele
     Private Function Servidor(ByVal arquivos As Dictionary(Of String, String)) As System.Net.HttpListener
         Dim livre As New System.Net.Sockets.TcpListener(System.Net.IPAddress.Loopback, 0)
         livre.Start()
@@ -121,9 +121,9 @@ Public Class FerramentasTests
                                      While http.IsListening
                                          Try
                                              Dim ctx = http.GetContext()
-                                             Dim nome = Mid(ctx.Request.Url.AbsolutePath, strAssemblyName.Length + 3)
+                                             Dim nome = ctx.Request.Url.AbsolutePath.Replace("/" & strAssemblyName & "/", "")
                                              pedidos.Add(nome)
-                                             If ctx.Request.Url.AbsolutePath.StartsWith("/" & strAssemblyName & "/") AndAlso arquivos.ContainsKey(nome) Then
+                                             If arquivos.ContainsKey(nome) Then
                                                  Dim dados = Text.Encoding.UTF8.GetBytes(arquivos(nome))
                                                  ctx.Response.ContentLength64 = dados.Length
                                                  ctx.Response.OutputStream.Write(dados, 0, dados.Length)
@@ -145,8 +145,6 @@ Public Class FerramentasTests
         Dim arquivo = IO.Path.Combine(IO.Path.GetTempPath(), "fatg3_clientes_teste.xlsx")
         Dim rel = "http://schemas.openxmlformats.org/officeDocument/2006/relationships"
         Dim partes As New Dictionary(Of String, String) From {
-            {"[Content_Types].xml", "<Types xmlns=""http://schemas.openxmlformats.org/package/2006/content-types""><Default Extension=""rels"" ContentType=""application/vnd.openxmlformats-package.relationships+xml""/><Default Extension=""xml"" ContentType=""application/xml""/><Override PartName=""/xl/workbook.xml"" ContentType=""application/vnd.openxmlformats-officedocument.spreadsheetml.sheet.main+xml""/><Override PartName=""/xl/worksheets/sheet1.xml"" ContentType=""application/vnd.openxmlformats-officedocument.spreadsheetml.worksheet+xml""/></Types>"},
-            {"_rels/.rels", "<Relationships xmlns=""http://schemas.openxmlformats.org/package/2006/relationships""><Relationship Id=""rId1"" Type=""" & rel & "/officeDocument"" Target=""xl/workbook.xml""/></Relationships>"},
             {"xl/workbook.xml", "<workbook xmlns=""http://schemas.openxmlformats.org/spreadsheetml/2006/main"" xmlns:r=""" & rel & """><sheets><sheet name=""Clientes"" sheetId=""1"" r:id=""rId1""/></sheets></workbook>"},
             {"xl/_rels/workbook.xml.rels", "<Relationships xmlns=""http://schemas.openxmlformats.org/package/2006/relationships""><Relationship Id=""rId1"" Type=""" & rel & "/worksheet"" Target=""worksheets/sheet1.xml""/></Relationships>"},
             {"xl/worksheets/sheet1.xml", "<worksheet xmlns=""http://schemas.openxmlformats.org/spreadsheetml/2006/main""><sheetData>" &
