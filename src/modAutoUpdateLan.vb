@@ -61,7 +61,7 @@ Module modAutoUpdateLan
                     For Each linha In updLinhas
                         Dim nomeArquivo As String
                         If InStr(linha, "|") > 0 Then
-                            nomeArquivo = Right(linha, InStr(linha, "|"))
+                            nomeArquivo = Mid(linha, InStr(linha, "|") + 1)
                         Else
                             nomeArquivo = linha
                         End If
