@@ -2,6 +2,9 @@
 ' seja a "entry assembly" e a pasta do programa (My.Application.Info.DirectoryPath) seja a
 ' pasta onde estão o programa e seus arquivos, como na instalação.
 Module Executar
+    ' Sai sem esperar o encerramento do Mono, que pode travar com as janelas e threads deixadas pelos testes
+    Private Declare Sub SairImediatamente Lib "libc" Alias "_exit" (ByVal codigo As Integer)
+
     Function Main(ByVal args As String()) As Integer
         Dim passaram, falharam As Integer
         ' Como nas máquinas dos usuários: números e datas no formato brasileiro (1.234,56 e dd/MM/yyyy)
@@ -21,6 +24,8 @@ Module Executar
             End While
         End Using
         Console.WriteLine(passaram & " passed, " & falharam & " failed")
-        Return If(falharam = 0 And passaram > 0, 0, 1)
+        Console.Out.Flush()
+        SairImediatamente(If(falharam = 0 And passaram > 0, 0, 1))
+        Return 1
     End Function
 End Module
