@@ -57,6 +57,20 @@ Public Class CadastrosTests
     End Sub
 
     <Fact>
+    Public Sub BancoSemNumeroMostraAMensagem()
+        Dim principal = Entrar()
+        principal.MenuCadastroBancos.PerformClick()
+        Dim frm = Aberta(Of frmCadastroBancos)()
+        frm.txtNome.Text = "Banco Sem Número"
+        Responder(MsgBoxResult.Ok)
+        frm.btSalvar.PerformClick()
+        Assert.Contains("Campo Número é obrigatório!", Mensagens)
+        Dim rs As New ADODB.Recordset
+        Consultar("SELECT `id` FROM `bancos` WHERE `nome` = ?", rs, "Banco Sem Número")
+        Assert.Equal(0, rs.RecordCount)
+    End Sub
+
+    <Fact>
     Public Sub EmpresaSalvaDadosEInscricaoDoSubstituto()
         Entrar().MenuCadastroEmpresa.PerformClick()
         Dim frm = Aberta(Of frmCadastroEmpresa)()

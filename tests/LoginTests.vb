@@ -19,16 +19,6 @@ Public Class LoginTests
         Assert.Contains("Informe o usuário e a senha.", Mensagens)
         Assert.Null(Aberta(Of frmPrincipal)())
     End Sub
-
-    <Fact>
-    Public Sub BancoSemNumeroMostraAMensagem()
-        Dim principal = Entrar()
-        principal.MenuCadastroBancos.PerformClick()
-        Dim frm = Aberta(Of frmCadastroBancos)()
-        Responder(MsgBoxResult.Ok)
-        frm.btSalvar.PerformClick()
-        Assert.Contains("Campo Número é obrigatório!", Mensagens)
-    End Sub
 End Class
 
 Public Class ConexaoTests
