@@ -55,6 +55,7 @@ Public Module Ambiente
     ' Sub - EscolherArquivo
     ' Description - Responde ao próximo diálogo de arquivo do Mono com o caminho dado
     Public Sub EscolherArquivo(ByVal caminho As String)
+        IO.Directory.CreateDirectory(IO.Path.Combine(Environment.GetEnvironmentVariable("HOME"), "Desktop")) ' pasta inicial do diálogo do Mono
         AoAbrir(Sub(f)
                     Dim dialogo As FileDialog = CType(f.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f), FileDialog)
                     If dialogo IsNot Nothing Then
@@ -114,7 +115,7 @@ Public Module Ambiente
                 f.DialogResult = CType(resposta, DialogResult)
             ElseIf f.Modal AndAlso respostas.Count > 0 AndAlso TypeOf respostas.Peek() Is Action(Of Form) Then
                 atendidas.Add(f)
-                CType(respostas.Dequeue(), Action(Of Form))(f)
+                f.BeginInvoke(CType(respostas.Dequeue(), Action(Of Form)), f) ' fora do Tick, para o relógio atender as mensagens que a ação abrir
             End If
         Next
     End Sub
