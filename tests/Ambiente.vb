@@ -63,10 +63,23 @@ Public Module Ambiente
                             c.Text = caminho
                         Next
                         For Each b In Controles(f).OfType(Of Button)()
-                            If b.Text.Contains("Open") Or b.Text.Contains("Save") Or b.Text.Contains("OK") Then b.PerformClick() : Exit For
+                            If b.Text.Contains("Open") Or b.Text.Contains("Save") Or b.Text.Contains("OK") Then Clicar(b) : Exit For
                         Next
                     End If
                 End Sub)
+    End Sub
+
+    ' Sub - Clicar
+    ' Description - Clica nos botões de uma janela modal, em ordem, cada um assim que puder ser clicado
+    '               (o Mono ignora PerformClick enquanto a janela ainda não aceita foco)
+    Public Sub Clicar(ByVal ParamArray botoes() As Button)
+        If botoes.Length = 0 OrElse botoes(0).FindForm() Is Nothing OrElse Not botoes(0).FindForm().Visible Then Return
+        If botoes(0).CanSelect Then
+            botoes(0).PerformClick()
+            Clicar(botoes.Skip(1).ToArray())
+        Else
+            botoes(0).BeginInvoke(New Action(Sub() Clicar(botoes)))
+        End If
     End Sub
 
     Private Function Controles(ByVal pai As Control) As IEnumerable(Of Control)

@@ -81,16 +81,15 @@ Public Class ConfiguracoesTests
     Public Sub ManutencaoLimpaSomenteAsTabelasMarcadas()
         Dim principal = Entrar()
         modDatabase.Executar("INSERT INTO `bancos` (`id`, `nome`) VALUES ('001', 'Banco Um')", True)
-        ' Executar mostra uma mensagem: roda fora do relógio que atende as janelas, para que ele a responda.
-        AoAbrir(Sub(f) f.BeginInvoke(Sub()
-                                         Dim m = CType(f, frmManutencaoLimparTabelas)
-                                         m.chkSelTodas.Checked = False
-                                         m.chkSelTodasPrincipal.Checked = False
-                                         m.listTabelas.SetItemChecked(m.listTabelas.Items.IndexOf("bancos"), True)
-                                         m.chkExcluir.Checked = True
-                                         m.btExecutar.PerformClick()
-                                         m.btFechar.PerformClick()
-                                     End Sub))
+        AoAbrir(Sub(f)
+                    Dim m = CType(f, frmManutencaoLimparTabelas)
+                    m.chkSelTodas.Checked = False
+                    m.chkSelTodasPrincipal.Checked = False
+                    m.listTabelas.SetItemChecked(m.listTabelas.Items.IndexOf("bancos"), True)
+                    m.chkExcluir.Checked = True
+                    m.btExecutar.PerformClick()
+                    m.btFechar.PerformClick()
+                End Sub)
         principal.MenuManutencaoLimparTabelas.PerformClick()
         Assert.Contains("Manutenção concluída!", Mensagens)
         Assert.Equal(0L, CadastrosTests.Valor("SELECT COUNT(*) FROM `bancos`"))

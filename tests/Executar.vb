@@ -11,6 +11,11 @@ Module Executar
         Globalization.CultureInfo.DefaultThreadCurrentCulture = New Globalization.CultureInfo("pt-BR")
         Dim fim As New Threading.ManualResetEvent(False)
         Using runner = Xunit.Runners.AssemblyRunner.WithoutAppDomain(GetType(Executar).Assembly.Location)
+            Dim atual As String = "", inicio As Date = Now
+            runner.OnTestStarting = Sub(i)
+                                        atual = i.TestDisplayName
+                                        inicio = Now
+                                    End Sub
             runner.OnTestPassed = Sub(i) passaram += 1
             runner.OnTestFailed = Sub(i)
                                       falharam += 1
@@ -18,7 +23,15 @@ Module Executar
                                   End Sub
             runner.OnExecutionComplete = Sub(i) fim.Set()
             runner.Start(If(args.Length > 0, args(0), Nothing), parallel:=False)
-            fim.WaitOne()
+            ' Um teste parado (uma janela modal sem resposta) encerra a execução com falha
+            While Not fim.WaitOne(1000)
+                If Now > inicio.AddMinutes(3) Then
+                    Console.WriteLine("[FALHOU] " & atual & ": parado há mais de 3 minutos")
+                    Console.WriteLine(passaram & " passed, " & falharam + 1 & " failed")
+                    Console.Out.Flush()
+                    SairImediatamente(1)
+                End If
+            End While
             While runner.Status <> Xunit.Runners.AssemblyRunnerStatus.Idle
                 Threading.Thread.Sleep(50)
             End While

@@ -104,10 +104,7 @@ Public Class FaturasTests
         ' o motivo é obrigatório; desistir reabilita o cadastro; o motivo começa vazio a cada vez
         AoAbrir(Sub(f)
                     CType(f, frmMotivoCancelamento).txtMotivo.Text = " "
-                    f.BeginInvoke(Sub()
-                                      CType(f, frmMotivoCancelamento).btOk.PerformClick()
-                                      CType(f, frmMotivoCancelamento).btCancelar.PerformClick()
-                                  End Sub)
+                    Clicar(CType(f, frmMotivoCancelamento).btOk, CType(f, frmMotivoCancelamento).btCancelar)
                 End Sub)
         frm.botaoCancelar.PerformClick()
         Assert.Contains("Por favor, informe o motivo do cancelamento.", Mensagens)
@@ -116,7 +113,7 @@ Public Class FaturasTests
         AoAbrir(Sub(f)
                     motivoAoAbrir = CType(f, frmMotivoCancelamento).txtMotivo.Text
                     CType(f, frmMotivoCancelamento).txtMotivo.Text = "Erro de digitação"
-                    f.BeginInvoke(Sub() CType(f, frmMotivoCancelamento).btOk.PerformClick())
+                    Clicar(CType(f, frmMotivoCancelamento).btOk)
                 End Sub)
         frm.botaoCancelar.PerformClick()
         Assert.Contains("Fatura cancelada com sucesso!", Mensagens)
