@@ -92,23 +92,21 @@ Public Class FerramentasTests
     End Sub
 
     <Fact>
-    Public Sub VerificacaoNaRedeAoEntrarCopiaOsArquivosDaVersaoNova()
+    Public Sub VerificacaoNaRedeAoEntrarSemVersaoNovaLimpaAPastaUpdate()
         Dim principal = Entrar()
         Dim rede = IO.Path.Combine(IO.Path.GetTempPath(), "rede-" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(IO.Path.Combine(rede, strAssemblyName))
-        IO.File.WriteAllLines(IO.Path.Combine(rede, strAssemblyName, "update.dat"), {"9|novo.txt"})
-        IO.File.WriteAllText(IO.Path.Combine(rede, strAssemblyName, "novo.txt"), "versão 9")
+        IO.File.WriteAllLines(IO.Path.Combine(rede, strAssemblyName, "update.dat"), {"2|novo.txt"})
+        IO.Directory.CreateDirectory(IO.Path.Combine(My.Application.Info.DirectoryPath, "Update"))
         setConfig("AutoUpdate.RemotePath", rede)
         principal.MenuTrocarUsuário.PerformClick()
         Dim login = Aberta(Of frmLogin)()
         login.txtUsuario.Text = "admin"
         login.txtSenha.Text = "admin"
-        ' O update.bat que substitui os arquivos só roda no Windows: o Mono não o executa
-        Assert.ThrowsAny(Of Exception)(Sub() login.btOk.PerformClick())
-        Global.WelroRa.NET.My.MyProject.Forms.frmPrincipal = Nothing ' a janela que não terminou de abrir
-        Assert.StartsWith("Existe uma atualização disponível.", Mensagens(0))
-        Assert.Equal("versão 9", IO.File.ReadAllText(IO.Path.Combine(My.Application.Info.DirectoryPath, "Update", "novo.txt")))
-        Assert.Contains("novo.txt", IO.File.ReadAllText(IO.Path.Combine(My.Application.Info.DirectoryPath, "update.bat")))
+        login.btOk.PerformClick()
+        Assert.NotNull(Aberta(Of frmPrincipal)())
+        Assert.Empty(Mensagens)
+        Assert.False(IO.Directory.Exists(IO.Path.Combine(My.Application.Info.DirectoryPath, "Update")))
     End Sub
 
     Private Function NomeEmpresa() As String
