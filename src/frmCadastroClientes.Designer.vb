@@ -600,7 +600,7 @@ Partial Class frmCadastroClientes
         Me.txtConta.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtConta.HidePromptOnLeave = True
         Me.txtConta.Location = New System.Drawing.Point(18, 22)
-        Me.txtConta.Mask = "####,#,##,##,##,#,###"
+        Me.txtConta.Mask = "###,##,#,#,##,##,###"
         Me.txtConta.Name = "txtConta"
         Me.txtConta.Size = New System.Drawing.Size(130, 23)
         Me.txtConta.TabIndex = 0

@@ -617,7 +617,7 @@ Public Class frmCadastroFaturas
             strSql &= "WHERE `id_fatura` = " & somenteDigitos(txtNumFatura.Text) & " "
         End If
 
-        Executar(strSql, True)
+        If Not Executar(strSql, True) Then Exit Sub
 
         If txtNumFatura.Text.Trim = "" Then
             'obtém o id da nova fatura, que será armazenado

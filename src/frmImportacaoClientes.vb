@@ -59,8 +59,8 @@ Public Class frmImportacaoClientes
 
                 ' The state is the first two characters of the trimmed column 12. The same value
                 ' feeds both code lookups and the `uf` column.
-                codMunicipio = getCodMunicipio(EscaparSql(GetValorXlsx(ef, i, 11).Trim), EscaparSql(Microsoft.VisualBasic.Left(GetValorXlsx(ef, i, 12).Trim, 2)))
-                codUf = getCodUf(EscaparSql(Microsoft.VisualBasic.Left(GetValorXlsx(ef, i, 12).Trim, 2)))
+                codMunicipio = getCodMunicipio(GetValorXlsx(ef, i, 11).Trim, Microsoft.VisualBasic.Left(GetValorXlsx(ef, i, 12).Trim, 2))
+                codUf = getCodUf(Microsoft.VisualBasic.Left(GetValorXlsx(ef, i, 12).Trim, 2))
 
                 cc = "INSERT INTO `clientes` SET "
                 cc &= "`contrato` = '" & EscaparSql(GetValorXlsx(ef, i, 1).Trim) & "', "

@@ -179,7 +179,7 @@ Public Class frmListagemFaturasEmAberto
 
     Private Sub txtCodigoCliente_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCodigoCliente.LostFocus
         If txtCodigoCliente.Text.Trim.Length > 0 Then
-            LocalizarCliente(CDbl(txtCodigoCliente.Text.Trim))
+            LocalizarCliente(Val(txtCodigoCliente.Text.Trim))
         Else
             txtNomeCliente.Text = ""
         End If

@@ -56,9 +56,18 @@ Public Class frmLogin
         If cmbEmpresa.Items.Count = 1 Then cmbEmpresa.SelectedIndex = 0
     End Sub
 
-    Private Sub cmbEmpresa_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbEmpresa.DropDown
+    ' A lista de empresas é sempre a do usuário e da senha conferidos: esvazia quando um deles muda
+    Private Sub txtUsuario_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtUsuario.TextChanged, txtSenha.TextChanged
+        cmbEmpresa.Items.Clear()
+        schemasEmpresas.Clear()
+    End Sub
+
+    ' e é carregada antes de a lista ser aberta: ao sair do usuário ou da senha, ou ao mostrar a tela
+    ' (Trocar Empresa a abre com os dois já preenchidos)
+    Private Sub txtSenha_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtUsuario.Leave, txtSenha.Leave, MyBase.Shown
+        If cmbEmpresa.Items.Count > 0 Then Exit Sub
         Dim rs As Recordset = ConsultarUsuario(False)
-        If rs IsNot Nothing And cmbEmpresa.Items.Count = 0 Then CarregarEmpresas(rs.Fields("id").Value)
+        If rs IsNot Nothing Then CarregarEmpresas(rs.Fields("id").Value)
     End Sub
 
     Private Sub btOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btOk.Click

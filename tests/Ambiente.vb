@@ -7,6 +7,7 @@ Public Module Ambiente
     Private ReadOnly respostas As New Queue(Of Object) ' MsgBoxResult para a próxima mensagem, Action(Of Form) para a próxima janela modal
     Private ReadOnly atendidas As New HashSet(Of Form)
     <ThreadStatic> Private relogio As Timer
+    Private iniciado As Boolean
 
     ' Sub - RecriarBanco
     ' Description - Apaga e recria os bancos a partir de database/schema.sql e dos stand-ins de stubs/databases
@@ -27,6 +28,10 @@ Public Module Ambiente
     Public Function Entrar(Optional ByVal login As String = "admin", Optional ByVal senha As String = "admin") As frmPrincipal
         FecharTudo()
         Vigiar()
+        If Not iniciado Then ' a inicialização do programa (estilos visuais), antes do primeiro login
+            GetType(ApplicationServices.WindowsFormsApplicationBase).GetMethod("OnInitialize", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(New Global.WelroRa.NET.My.MyApplication(), {New ObjectModel.ReadOnlyCollection(Of String)({"/nosplash"})})
+            iniciado = True
+        End If
         RecriarBanco()
         GravarConexaoMySql("localhost", PortaBanco, "fatg3", "fatg3")
         Dim frm As frmLogin = Global.WelroRa.NET.My.MyProject.Forms.frmLogin

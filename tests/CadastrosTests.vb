@@ -103,12 +103,12 @@ Public Class CadastrosTests
         frm.txtBairro.Text = "Centro"
         frm.txtMunicipio.Text = "Goiânia"
         frm.txtUf.Text = "GO"
-        frm.txtConta.Text = "1120.1.01.01.00.1.001"
+        frm.txtConta.Text = "112.01.1.1.01.00.001"
         frm.btProcurarContato.PerformClick()
         Escolher("7")
         Assert.Equal("Maria", frm.txtNomeContato.Text)
         frm.botaoSalvar.PerformClick()
-        Dim id = CStr(Valor("SELECT `id` FROM `clientes` WHERE `nome` = 'Cliente Um' AND `id_contato` = 7"))
+        Dim id = CStr(Valor("SELECT `id` FROM `clientes` WHERE `nome` = 'Cliente Um' AND `id_contato` = 7 AND `conta_contabil` = '112.01.1.1.01.00.001'"))
         frm.txtId.Text = id
         Tecla(frm.txtId, Keys.Enter)
         Assert.Equal("Cliente Um", frm.txtRazaoSocial.Text)
@@ -130,7 +130,7 @@ Public Class CadastrosTests
     End Sub
 
     <Fact>
-    Public Sub ClienteComCnpjInvalidoMostraAMensagemENaoSalva()
+    Public Sub ClienteSemContaOuComCnpjInvalidoMostraAMensagemENaoSalva()
         Entrar().MenuCadastroDeClientes.PerformClick()
         Dim frm = Aberta(Of frmCadastroClientes)()
         frm.txtRazaoSocial.Text = "Cliente Um"
@@ -139,7 +139,9 @@ Public Class CadastrosTests
         frm.txtBairro.Text = "Centro"
         frm.txtMunicipio.Text = "Goiânia"
         frm.txtUf.Text = "GO"
-        frm.txtConta.Text = "1120.1.01.01.00.1.001"
+        frm.botaoSalvar.PerformClick()
+        Assert.Contains("Por favor, digite a conta contábil do cliente!", Mensagens)
+        frm.txtConta.Text = "112.01.1.1.01.00.001"
         frm.botaoSalvar.PerformClick()
         Assert.Contains("O CNPJ digitado é inválido!" & vbCrLf & vbCrLf & "Por favor, digite um CNPJ válido.", Mensagens)
         Assert.Equal(0L, Valor("SELECT COUNT(*) FROM `clientes`"))
@@ -168,6 +170,7 @@ Public Class CadastrosTests
         Entrar().MenuCadastroCFOP.PerformClick()
         Dim frm = Aberta(Of frmCadastroCFOP)()
         Assert.Equal(16, frm.lvCfop.Items.Count)
+        Assert.True(CBool(GetType(ListView).GetProperty("UsingGroups", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm.lvCfop))) ' os grupos 5000 e 6000 são desenhados
         Dim item = frm.lvCfop.Items.Cast(Of ListViewItem)().First(Function(i) i.Text = "5251")
         item.Selected = True
         Disparar(frm.lvCfop, "OnDoubleClick", EventArgs.Empty)

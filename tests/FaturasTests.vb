@@ -220,7 +220,7 @@ Public Class FaturasTests
     End Sub
 
     <Fact>
-    Public Sub SalvarSemClienteOuSemItemMostraAMensagemENaoGravaNada()
+    Public Sub SalvarSemClienteSemItemOuComErroNaGravacaoNaoGravaNada()
         Dim principal = Entrar()
         Responder(MsgBoxResult.Yes)
         NovoCliente()
@@ -233,9 +233,14 @@ Public Class FaturasTests
         CallByName(frm, "LocalizarCliente", CallType.Method, "1")
         frm.botaoSalvar.PerformClick()
         Assert.Contains("Por favor, inclua ao menos um item na fatura.", Mensagens)
+        ' sem o número da NF-e a gravação da fatura falha: os itens da fatura 1 ficam como estão
+        IncluirItem(frm, "5", "1")
+        frm.txtNFe.Text = ""
+        frm.botaoSalvar.PerformClick()
+        Assert.StartsWith("Erro ao executar o comando:", Mensagens.Last())
 
         Assert.Equal(1L, Valor("SELECT COUNT(*) FROM `faturas`"))
-        Assert.Equal(1L, Valor("SELECT COUNT(*) FROM `faturas_itens` WHERE `id_fatura` = 1"))
+        Assert.Equal(100D, CDec(Valor("SELECT `quantidade` FROM `faturas_itens` WHERE `id_fatura` = 1")))
         Assert.Equal(3L, Valor("SELECT COUNT(*) FROM `parcelas`"))
     End Sub
 

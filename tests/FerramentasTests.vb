@@ -39,8 +39,9 @@ Public Class FerramentasTests
     Public Sub ImportacaoDeClientesSubstituiOsClientesPelosDaPlanilha()
         Dim principal = Entrar()
         modDatabase.Executar("INSERT INTO `clientes` (`nome`) VALUES (?)", True, "Antigo")
+        modDatabase.Executar("INSERT INTO `cod_uf_municipio` (`cod_uf`, `uf`, `cod_municipio`, `nome_municipio`) VALUES (15, 'PA', 1505502, ?)", True, "Pau D'Arco")
         Dim arquivo = Planilha({"Nº", "Contrato", "Nome", "Unidade", "CNPJ", "IE", "Endereço", "Número", "CEP", "Complemento", "Bairro", "Município", "UF", "Conta", "Contato", "Telefone", "E-mail"},
-                               {"1", "CT-01", "Cliente", "Usina", "12345678000195", "123", "Rua A", "10", "12345678", "Sala 1", "Centro", "Cidade", "SP", "1.1.01", "Fulano", "01133334444", "a@x.com - b@x.com"})
+                               {"1", "CT-01", "Cliente", "Usina", "12345678000195", "123", "Rua A", "10", "12345678", "Sala 1", "Centro", "Pau D'Arco", "PA", "1.1.01", "Fulano", "01133334444", "a@x.com - b@x.com"})
         principal.MenuFerramentasImportacaoClientes.PerformClick()
         Dim frm = Aberta(Of frmImportacaoClientes)()
         EscolherArquivo(arquivo)
@@ -48,9 +49,9 @@ Public Class FerramentasTests
         frm.btAnalisar.PerformClick()
         Assert.Contains("Concluído!", Mensagens)
         Dim rs As New ADODB.Recordset
-        Consultar("SELECT c.`nome`, c.`cnpj`, c.`uf`, k.`telefone`, k.`email_alternativo` FROM `clientes` c JOIN `contatos` k ON k.`id` = c.`id_contato`", rs)
+        Consultar("SELECT c.`nome`, c.`cnpj`, c.`uf`, c.`cod_municipio`, c.`cod_uf`, k.`telefone`, k.`email_alternativo` FROM `clientes` c JOIN `contatos` k ON k.`id` = c.`id_contato`", rs)
         Assert.Equal(1, rs.RecordCount)
-        Assert.Equal({"Cliente - Usina", "12.345.678/0001-95", "SP", "(11) 3333-4444", "b@x.com"}, Enumerable.Range(0, 5).Select(Function(i) CStr(rs.Fields(i).Value)))
+        Assert.Equal({"Cliente - Usina", "12.345.678/0001-95", "PA", "1505502", "15", "(11) 3333-4444", "b@x.com"}, Enumerable.Range(0, 7).Select(Function(i) CStr(rs.Fields(i).Value)))
     End Sub
 
     <Fact>

@@ -19,6 +19,30 @@ Public Class LoginTests
         Assert.Contains("Informe o usuário e a senha.", Mensagens)
         Assert.Null(Aberta(Of frmPrincipal)())
     End Sub
+
+    <Fact>
+    Public Sub ListaDeEmpresasEDoUsuarioConferido()
+        Dim principal = Entrar()
+        modDatabase.Executar("CREATE DATABASE IF NOT EXISTS `fatg3_teste`", True)
+        Try
+            modDatabase.Executar("INSERT INTO `fatg3`.`usuarios` (`id`, `nome`, `login`, `senha`) VALUES (2, 'Ana', 'ana', ?)", True, Crypt("ana1"))
+            modDatabase.Executar("INSERT INTO `fatg3`.`usuarios_empresas` (`id_usuario`, `empresa`, `permissao`) VALUES (1, 'TESTE', 1), (2, 'DEMO', 1), (2, 'TESTE', 0)", True)
+            principal.MenuTrocarUsuário.PerformClick()
+            Dim frm = Aberta(Of frmLogin)()
+            frm.txtUsuario.Text = "admin"
+            frm.txtSenha.Text = "admin"
+            CadastrosTests.Disparar(frm.txtSenha, "OnLeave", EventArgs.Empty) ' a lista está pronta antes de ser aberta
+            Assert.Equal({"DEMO", "TESTE"}, frm.cmbEmpresa.Items.Cast(Of String)())
+            frm.cmbEmpresa.SelectedItem = "TESTE"
+            frm.txtUsuario.Text = "ana"
+            frm.txtSenha.Text = "ana1"
+            frm.btOk.PerformClick()
+            Assert.Equal("ana", usuario.login)
+            Assert.Equal("fatg3_demo", strBancoDados)
+        Finally
+            modDatabase.Executar("DROP DATABASE `fatg3_teste`", True)
+        End Try
+    End Sub
 End Class
 
 Public Class ConexaoTests

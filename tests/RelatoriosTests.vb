@@ -50,6 +50,9 @@ Public Class RelatoriosTests
         Fatura(2, 1, #3/1/2026#, 8642D, #3/15/2026#)
         principal.MenuRelatoriosFaturasEmAberto.PerformClick()
         Dim frm = Aberta(Of frmListagemFaturasEmAberto)()
+        frm.txtCodigoCliente.Text = "abc" ' código com letras: nenhum cliente, os campos são limpos
+        CadastrosTests.Disparar(frm.txtCodigoCliente, "OnLostFocus", EventArgs.Empty)
+        Assert.Equal("", frm.txtCodigoCliente.Text)
         frm.dtpPosicao.Value = #2/1/2026#
         Responder(MsgBoxResult.Ok)
         frm.botaoImprimir.PerformClick()
@@ -69,6 +72,9 @@ Public Class RelatoriosTests
         Fatura(2, 1, #3/1/2026#, 8642D, #3/15/2026#)
         principal.MenuRelatoriosFaturasPagas.PerformClick()
         Dim frm = Aberta(Of frmListagemFaturasPagas)()
+        frm.txtCodigoCliente.Text = "abc"
+        CadastrosTests.Disparar(frm.txtCodigoCliente, "OnLostFocus", EventArgs.Empty)
+        Assert.Equal("", frm.txtCodigoCliente.Text)
         frm.dtpDataIni.Value = #1/1/2026#
         frm.dtpDataFim.Value = #1/31/2026#
         Responder(MsgBoxResult.Ok)
@@ -185,11 +191,17 @@ Public Class RelatoriosTests
         frm.btProxima.PerformClick()
         Assert.True(frm.btUltima.Enabled)
 
-        Dim fonte = Function() CType(frm.crViewer.Controls(0).Controls(0), TabControl).TabPages(0).Controls(0).Font.Size
+        Dim aba = CType(frm.crViewer.Controls(0).Controls(0), TabControl).TabPages(0)
+        Dim fonte = Function() aba.Controls(0).Font.Size
         frm.cbZoom.SelectedItem = "200%"
         Assert.Equal(18, fonte(), 1)
         frm.cbZoom.SelectedItem = "50%"
         Assert.Equal(4.5, fonte(), 1)
+        ' o texto ocupa a aba inteira em qualquer zoom e tamanho da janela
+        frm.cbZoom.SelectedItem = "Página Inteira"
+        frm.Height += 200
+        Application.DoEvents()
+        Assert.Equal(aba.ClientSize, aba.Controls(0).Size)
     End Sub
 
     <Fact>

@@ -188,7 +188,8 @@ Namespace CrystalDecisions.Windows.Forms
 
         Private Const TamanhoFonte As Single = 9
         Private ReadOnly abas As New System.Windows.Forms.TabControl With {.Dock = System.Windows.Forms.DockStyle.Fill}
-        Private ReadOnly texto As New System.Windows.Forms.TextBox With {.Dock = System.Windows.Forms.DockStyle.Fill, .Multiline = True, .ReadOnly = True, .WordWrap = False, .ScrollBars = System.Windows.Forms.ScrollBars.Both, .Font = New System.Drawing.Font(System.Drawing.FontFamily.GenericMonospace, TamanhoFonte)}
+        ' RichTextBox: no Mono um TextBox multilinha refaz a própria altura a cada troca de fonte e deixa de ocupar a aba
+        Private ReadOnly texto As New System.Windows.Forms.RichTextBox With {.Dock = System.Windows.Forms.DockStyle.Fill, .ReadOnly = True, .WordWrap = False, .ScrollBars = System.Windows.Forms.RichTextBoxScrollBars.Both, .Font = New System.Drawing.Font(System.Drawing.FontFamily.GenericMonospace, TamanhoFonte)}
         Private fonte As Object
         Private paginas As New List(Of List(Of String))
         Private pagina As Integer = 1
