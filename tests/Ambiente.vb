@@ -6,6 +6,7 @@ Public Module Ambiente
     Public ReadOnly Mensagens As New List(Of String)
     Private ReadOnly respostas As New Queue(Of Object) ' MsgBoxResult para a próxima mensagem, Action(Of Form) para a próxima janela modal
     Private ReadOnly atendidas As New HashSet(Of Form)
+    Private ReadOnly aClicar As New List(Of Button()) ' botões que ainda não podiam ser clicados, tentados de novo no próximo tique
     <ThreadStatic> Private relogio As Timer
     Private iniciado As Boolean
 
@@ -76,14 +77,15 @@ Public Module Ambiente
 
     ' Sub - Clicar
     ' Description - Clica nos botões de uma janela modal, em ordem, cada um assim que puder ser clicado
-    '               (o Mono ignora PerformClick enquanto a janela ainda não aceita foco)
+    '               (o Mono ignora PerformClick enquanto a janela ainda não aceita foco; repostar a tentativa
+    '               de imediato ocuparia o laço de mensagens e o relógio não atenderia a mensagem por cima)
     Public Sub Clicar(ByVal ParamArray botoes() As Button)
         If botoes.Length = 0 OrElse botoes(0).FindForm() Is Nothing OrElse Not botoes(0).FindForm().Visible Then Return
         If botoes(0).CanSelect Then
             botoes(0).PerformClick()
             Clicar(botoes.Skip(1).ToArray())
         Else
-            botoes(0).BeginInvoke(New Action(Sub() Clicar(botoes)))
+            aClicar.Add(botoes)
         End If
     End Sub
 
@@ -112,6 +114,7 @@ Public Module Ambiente
         Mensagens.Clear()
         respostas.Clear()
         atendidas.Clear()
+        aClicar.Clear()
     End Sub
 
     Private Sub Vigiar()
@@ -122,6 +125,10 @@ Public Module Ambiente
     End Sub
 
     Private Sub Atender(ByVal sender As Object, ByVal e As EventArgs)
+        For Each botoes In aClicar.ToList()
+            aClicar.Remove(botoes)
+            If botoes(0).IsHandleCreated Then botoes(0).BeginInvoke(New Action(Sub() Clicar(botoes)))
+        Next
         atendidas.RemoveWhere(Function(f) Not f.Visible) ' uma janela reaproveitada (diálogo, instância padrão) é atendida de novo ao reabrir
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
             If atendidas.Contains(f) OrElse Not f.Visible Then Continue For
