@@ -34,6 +34,9 @@ Public Module Ambiente
             iniciado = True
         End If
         RecriarBanco()
+        ' Status de atualização vazio, como num programa novo: o resultado de um teste anterior (mesmo
+        ' processo) faria o TimerCheckUpdate do novo frmPrincipal mostrar uma mensagem
+        strAtualizacaoDisponivel = ""
         GravarConexaoMySql("localhost", PortaBanco, "fatg3", "fatg3")
         Dim frm As frmLogin = Global.WelroRa.NET.My.MyProject.Forms.frmLogin
         frm.Show()
