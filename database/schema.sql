@@ -245,7 +245,7 @@ INSERT  INTO `pesquisa`(`tabela`,`campo`,`descricao`,`filtro`,`coluna`,`formato`
 ('bancos','nome','Nome','S','S',NULL,'P',100,'E',2),
 ('bancos','agencia','Agência','S','S',NULL,'P',100,'E',3),
 ('bancos','conta','Conta Corrente','S','S',NULL,'P',100,'E',4),
-('bancos','digito','Dígito','N','S',NULL,'P',100,'E',6),
+('bancos','digito','Dígito','N','S',NULL,'P',100,'E',5),
 ('bancos','final_conta_contabil','Conta Contábil','S','S',NULL,'P',100,'E',6),
 ('clientes','id','Código','S','S',NULL,'P',50,'D',1),
 ('clientes','nome','Razão Social','S','S',NULL,'P',100,'E',2),

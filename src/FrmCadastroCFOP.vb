@@ -54,6 +54,7 @@ Public Class frmCadastroCFOP
                 End If
                 Rs.MoveNext()
             Loop
+            Rs.Close()
         End If
     End Sub
 

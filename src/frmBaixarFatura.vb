@@ -57,7 +57,7 @@ Public Class frmBaixarFatura
         End If
     End Sub
     ''' <summary>
-    ''' A null retencao leaves chkRetencao and id_retencao as they were from the previous customer.
+    ''' A null retencao counts as no retention, as 0 does.
     ''' </summary>
     Public Sub LocalizarCliente(ByVal id As Double)
         Dim rs As New ADODB.Recordset
@@ -77,6 +77,9 @@ Public Class frmBaixarFatura
                     chkRetencao.Checked = False
                     id_retencao = 0
                 End If
+            Else
+                chkRetencao.Checked = False
+                id_retencao = 0
             End If
             txtCodigoCliente.SelectAll()
         Else
@@ -92,6 +95,7 @@ Public Class frmBaixarFatura
         txtCodigoCliente.Text = ""
         txtNomeCliente.Text = ""
         chkRetencao.Checked = False
+        id_retencao = 0
         listFaturas.Items.Clear()
         listRetencao.Items.Clear()
         txtQuantidadeFaturas.Text = "0"
@@ -203,6 +207,9 @@ Public Class frmBaixarFatura
         csll = 0
         irrf = 0
         valor_total = 0
+        ' A code typed without Enter is looked up here too, so the bank id and its ledger account
+        ' written below belong to an existing bank.
+        LocalizarBanco(txtCodigoBanco.Text)
         If Len(Trim(txtCodigoBanco.Text)) = 0 Then
             MsgBox("Campo Código Banco é obrigatório!", MsgBoxStyle.Critical)
             txtCodigoBanco.Focus()
@@ -223,11 +230,10 @@ Public Class frmBaixarFatura
                 valor_total -= pis + cofins + csll + irrf
                 strSql = "UPDATE `parcelas` SET "
                 strSql = strSql & "`data_pagamento` = '" & Format(dtpDataBaixa.Value, "yyyy-MM-dd") & "', "
-                ' The Double becomes text in the current culture, then "." is removed and ","
-                ' turned into ".". For example, 1234,5 becomes "1234.5". This assumes a comma
-                ' decimal separator.
-                strSql = strSql & "`valor_pago` = " & Replace(Replace(valor_total, ".", ""), ",", ".") & ", "
-                strSql = strSql & "`valor_retido` = " & Replace(Replace(pis + cofins + csll + irrf, ".", ""), ",", ".") & ", "
+                ' SetDoubleMySql writes the Double with a "." decimal point whatever the culture,
+                ' e.g. 1234,5 becomes "1234.5".
+                strSql = strSql & "`valor_pago` = " & SetDoubleMySql(valor_total) & ", "
+                strSql = strSql & "`valor_retido` = " & SetDoubleMySql(pis + cofins + csll + irrf) & ", "
                 ' The bank code is padded to three digits, e.g. "7" becomes "007".
                 strSql = strSql & "`id_banco` = '" & Format(Val(txtCodigoBanco.Text), "000") & "', "
                 strSql = strSql & "`conta_contabil` = '" & Conta_Contabil & "' "
@@ -333,25 +339,25 @@ Public Class frmBaixarFatura
                 Case 1 ' COFINS
                     strSql = strSql & "descricao            = 'COFINS', "
                     strSql = strSql & "percentual           = " & Replace(Replace(getConfig("impostos.percentual.cofins"), ".", ""), ",", ".") & ", "
-                    strSql = strSql & "valor                = " & Replace(Replace(calculaRetencaoCofins(valor_fatura), ".", ""), ",", ".") & ", "
+                    strSql = strSql & "valor                = " & SetDoubleMySql(calculaRetencaoCofins(valor_fatura)) & ", "
                     strSql = strSql & "final_conta_contabil = '" & getConfig("impostos.conta.cofins") & "', "
                 Case 2 ' CSLL
                     strSql = strSql & "descricao            = 'CSLL', "
                     strSql = strSql & "percentual           = " & Replace(Replace(getConfig("impostos.percentual.csll"), ".", ""), ",", ".") & ", "
-                    strSql = strSql & "valor                = " & Replace(Replace(calculaRetencaoCsll(valor_fatura), ".", ""), ",", ".") & ", "
+                    strSql = strSql & "valor                = " & SetDoubleMySql(calculaRetencaoCsll(valor_fatura)) & ", "
                     strSql = strSql & "final_conta_contabil = '" & getConfig("impostos.conta.csll") & "', "
                 Case 3 ' IRRF
                     strSql = strSql & "descricao            = 'IRRF', "
-                    strSql = strSql & "percentual           = " & Replace(Replace(getConfig("impostos.percentual.irrf"), ".", ""), ",", ".") & ", "
-                    strSql = strSql & "valor                = " & Replace(Replace(calculaRetencaoIrrf(valor_fatura, id_retencao), ".", ""), ",", ".") & ", "
+                    strSql = strSql & "percentual           = " & Replace(Replace(getConfig(IIf(pIdRetencao = 1, "impostos.percentual.irrf", "impostos.percentual.irrf_uniao")), ".", ""), ",", ".") & ", "
+                    strSql = strSql & "valor                = " & SetDoubleMySql(calculaRetencaoIrrf(valor_fatura, id_retencao)) & ", "
                     strSql = strSql & "final_conta_contabil = '" & getConfig("impostos.conta.irrf") & "', "
                 Case 4 ' PIS
                     strSql = strSql & "descricao            = 'PIS', "
                     strSql = strSql & "percentual           = " & Replace(Replace(getConfig("impostos.percentual.pis"), ".", ""), ",", ".") & ", "
-                    strSql = strSql & "valor                = " & Replace(Replace(calculaRetencaoPis(valor_fatura), ".", ""), ",", ".") & ", "
+                    strSql = strSql & "valor                = " & SetDoubleMySql(calculaRetencaoPis(valor_fatura)) & ", "
                     strSql = strSql & "final_conta_contabil = '" & getConfig("impostos.conta.pis") & "', "
             End Select
-            strSql = strSql & "base_calculo         = " & Replace(Replace(valor_fatura, ".", ""), ",", ".") & ", "
+            strSql = strSql & "base_calculo         = " & SetDoubleMySql(valor_fatura) & ", "
             ' Uses the same yyyy-MM-dd date as the parcelas update, so tax rows and the payment
             ' share a date.
             strSql = strSql & "data_pagamento       = '" & Format(dtpDataBaixa.Value, "yyyy-MM-dd") & "' "

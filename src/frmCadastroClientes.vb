@@ -134,18 +134,18 @@ Public Class frmCadastroClientes
             Exit Sub
         End If
 
-        codMunicipio = getCodMunicipio(Replace(txtMunicipio.Text, "'", "''"), txtUf.Text)
+        If Trim(txtUf.Text) = "" Then
+            MsgBox("Por favor, digite o UF do cliente!", 48)
+            txtUf.Focus()
+            Exit Sub
+        End If
+
+        codMunicipio = getCodMunicipio(txtMunicipio.Text, txtUf.Text)
 
         ' getCodMunicipio signals an unknown municipality with -1.
         If codMunicipio = -1 Then
             MsgBox("O sistema não pode encontrar o código do município digitado." & vbCrLf & vbCrLf & "Por favor, verifique o município e tente novamente.", 48)
             txtMunicipio.Focus()
-            Exit Sub
-        End If
-
-        If Trim(txtUf.Text) = "" Then
-            MsgBox("Por favor, digite o UF do cliente!", 48)
-            txtUf.Focus()
             Exit Sub
         End If
 
@@ -220,8 +220,9 @@ Public Class frmCadastroClientes
         End Select
 
         ' When no contact is linked, NULL is written, so clearing the contact fields unlinks it on
-        ' save.
-        sql = sql & "id_contato = " & IIf(txtIdContato.Text.Length = 0, "NULL", txtIdContato.Text) & ", "
+        ' save. The contact id goes as a parameter of Executar.
+        sql = sql & "id_contato = ?, "
+        Dim idContato As Object = IIf(txtIdContato.Text.Length = 0, DBNull.Value, txtIdContato.Text)
         ' The change timestamp comes from this machine's clock, not the database server's.
         sql = sql & "data_alteracao = '" & Format(Now(), "yyyy-MM-dd HH:mm:ss") & "' "
 
@@ -229,10 +230,10 @@ Public Class frmCadastroClientes
         ' this was an update or an insert.
         If Len(Trim(txtId.Text)) <> 0 Then
             sql = sql & "WHERE id = '" & EscaparSql(txtId.Text) & "' "
-            Executar(sql, True)
+            Executar(sql, True, idContato)
             GravaRastreamento("Alterou o cadastro do cliente `" & txtRazaoSocial.Text & "`.")
         Else
-            Executar(sql, True)
+            Executar(sql, True, idContato)
             GravaRastreamento("Cadastrou o cliente `" & txtRazaoSocial.Text & "`.")
         End If
 

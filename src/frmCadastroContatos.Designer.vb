@@ -236,7 +236,7 @@ Partial Class frmCadastroContatos
         Me.txtCelular.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtCelular.HidePromptOnLeave = True
         Me.txtCelular.Location = New System.Drawing.Point(361, 71)
-        Me.txtCelular.Mask = "(99) 0000-0000"
+        Me.txtCelular.Mask = "(99) 00000-0000"
         Me.txtCelular.Name = "txtCelular"
         Me.txtCelular.Size = New System.Drawing.Size(100, 20)
         Me.txtCelular.TabIndex = 4

@@ -210,9 +210,9 @@ Public Class frmCadastroContatos
                             ' The client id goes in the zero-width colId column.
                             ' lvClientes_DoubleClick reads it back from SubItems(0).
                             ListItens = lvClientes.Items.Add(rsCli.Fields("id").Value)
-                            ListItens.SubItems.Add(rsCli.Fields("contrato").Value)
-                            ListItens.SubItems.Add(rsCli.Fields("nome").Value)
-                            ListItens.SubItems.Add(rsCli.Fields("cnpj").Value)
+                            ListItens.SubItems.Add(rsCli.Fields("contrato").Value.ToString)
+                            ListItens.SubItems.Add(rsCli.Fields("nome").Value.ToString)
+                            ListItens.SubItems.Add(rsCli.Fields("cnpj").Value.ToString)
                             ' Count is taken after the add, so the 2nd, 4th, 6th... rows get the
                             ' light shading.
                             If lvClientes.Items.Count Mod 2 = 0 Then lvClientes.Items(lvClientes.Items.Count - 1).BackColor = Color.WhiteSmoke

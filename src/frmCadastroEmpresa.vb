@@ -144,6 +144,7 @@ Public Class frmCadastroEmpresa
                 txtTelefoneContato.Text = IIf(IsDBNull(RS.Fields("fone").Value), "", RS.Fields("fone").Value)
                 txtFaxContato.Text = IIf(IsDBNull(RS.Fields("fax").Value), "", RS.Fields("fax").Value)
             End If
+            RS.Close()
         End If
 
     End Sub
@@ -274,10 +275,14 @@ Public Class frmCadastroEmpresa
 
     ''' <summary>
     ''' Uses the same key as the selection handler, so a saved value is shown again when that state
-    ''' is picked. A state must be selected first; with none, SelectedItem is Nothing and building
-    ''' the key fails.
+    ''' is picked. A state must be selected first; with none, nothing is saved.
     ''' </summary>
     Private Sub btSalvarIeSubstTrib_Click(sender As System.Object, e As System.EventArgs) Handles btSalvarIeSubstTrib.Click
+        If cmbEstadosInscEstSubstTrib.SelectedItem Is Nothing Then
+            MsgBox("Por favor, selecione um estado.", vbExclamation)
+            cmbEstadosInscEstSubstTrib.Focus()
+            Exit Sub
+        End If
         '---Salva a Inscrição Estadual do Substituto Tributário---'
         Call setConfig("empresa.cadastro.inscricaoEstadualSubstitutoTributario." & LCase(Mid(CType(cmbEstadosInscEstSubstTrib.SelectedItem, String), cmbEstadosInscEstSubstTrib.SelectedItem.ToString.Length - 2, 2)), txtIeSubstTrib.Text, "Inscrição Estadual do Substituto Tributário - " & cmbEstadosInscEstSubstTrib.SelectedItem)
         MsgBox("Inscrição Estadual gravada com sucesso!", vbInformation)
@@ -300,6 +305,6 @@ Public Class frmCadastroEmpresa
 
     Private Sub txtIeSubstTrib_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txtIeSubstTrib.KeyPress
         '---Evento para permitir apenas digitação de números---'
-        somenteInteger(e.KeyChar, txtInscricaoMunicipal, False)
+        somenteInteger(e.KeyChar, txtIeSubstTrib, False)
     End Sub
 End Class

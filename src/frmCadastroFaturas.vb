@@ -592,10 +592,10 @@ Public Class frmCadastroFaturas
 
         If getConfig("impostos.incidePisCofins") = "S" Then
             ' PIS and COFINS are taken on the total minus the ICMS, while calculaRetencoes uses
-            ' the full total. The replaces assume the text uses dot for thousands and comma for
-            ' decimals, so "1.234,56" becomes "1234.56".
-            strSql &= "`valor_pis` = " & Replace(Replace(calculaRetencaoPis(txtValorTotal.Text - txtValorIcms.Text), ".", ""), ",", ".") & ", "
-            strSql &= "`valor_cofins` = " & Replace(Replace(calculaRetencaoCofins(txtValorTotal.Text - txtValorIcms.Text), ".", ""), ",", ".") & ", "
+            ' the full total. SetDoubleMySql writes the result with a "." decimal point, so
+            ' 1234,56 becomes "1234.56".
+            strSql &= "`valor_pis` = " & SetDoubleMySql(calculaRetencaoPis(txtValorTotal.Text - txtValorIcms.Text)) & ", "
+            strSql &= "`valor_cofins` = " & SetDoubleMySql(calculaRetencaoCofins(txtValorTotal.Text - txtValorIcms.Text)) & ", "
         Else
             strSql &= "`valor_pis` = 0, "
             strSql &= "`valor_cofins` = 0, "
@@ -735,7 +735,7 @@ Public Class frmCadastroFaturas
         'esta rotina limpa todos os campos do formulário
 
         btProcurarCliente.Enabled = True
-
+        btCalcular.Enabled = True
 
         txtNumFatura.Text = ""
         txtNFe.Text = ""

@@ -206,7 +206,7 @@ Public Class frmCadastroUsuarios
 
             Dim rub_DadosUsuario As Recordset = New Recordset
 
-            ini_sql = "SELECT MAX(`id`) AS `ultimoId` FROM `" & strPrefixoTabelas & "`.`usuarios` "
+            ini_sql = "SELECT LAST_INSERT_ID() AS `ultimoId` "
 
             Consultar(ini_sql, rub_DadosUsuario)
 

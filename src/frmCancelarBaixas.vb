@@ -97,7 +97,7 @@ Public Class frmCancelarBaixas
         ' Enter arrives as character 13, which equals Keys.Enter.
         If Asc(e.KeyChar) = Keys.Enter Then
             If Len(Trim(txtCodigoCliente.Text)) > 0 Then
-                LocalizarCliente(txtCodigoCliente.Text)
+                LocalizarCliente(Val(txtCodigoCliente.Text))
                 txtCodigoCliente.SelectAll()
             End If
         End If
@@ -232,6 +232,7 @@ Public Class frmCancelarBaixas
                     End If
                     rs_faturas.MoveNext()
                 Loop
+                rs_faturas.Close()
                 btCancelarBaixar.Enabled = True
             End If
             btCancelarBaixar.Enabled = True
@@ -279,12 +280,11 @@ Public Class frmCancelarBaixas
                 strSql &= "`data_cancelamento` = '" & Format(Today, "yyyy-MM-dd") & "', "
                 ' The payment date is parsed back from the dd/MM/yyyy text shown in column 4.
                 strSql &= "`data_pagamento` = '" & Format(CDate(listFaturas.Items(i).SubItems(4).Text), "yyyy-MM-dd") & "', "
-                ' Amounts come back from the displayed "Standard" text. Thousand dots are dropped
-                ' and the decimal comma becomes a point so the server reads a number, e.g.
-                ' "1.234,56" becomes 1234.56.
-                strSql &= "`valor_parcela` = " & Replace(Replace(listFaturas.Items(i).SubItems(6).Text, ".", ""), ",", ".") & ", "
-                strSql &= "`valor_retido` = " & Replace(Replace(listFaturas.Items(i).SubItems(7).Text, ".", ""), ",", ".") & ", "
-                strSql &= "`valor_pago` = " & Replace(Replace(listFaturas.Items(i).SubItems(8).Text, ".", ""), ",", ".") & ", "
+                ' Amounts come back from the displayed "Standard" text, read as a number in the
+                ' same culture and written with a "." decimal point, e.g. "1.234,56" becomes 1234.56.
+                strSql &= "`valor_parcela` = " & SetDoubleMySql(CDbl(listFaturas.Items(i).SubItems(6).Text)) & ", "
+                strSql &= "`valor_retido` = " & SetDoubleMySql(CDbl(listFaturas.Items(i).SubItems(7).Text)) & ", "
+                strSql &= "`valor_pago` = " & SetDoubleMySql(CDbl(listFaturas.Items(i).SubItems(8).Text)) & ", "
                 strSql &= "`motivo` = '" & EscaparTexto(txtMotivo.Text) & "' "
 
                 modDatabase.Executar(strSql, True)

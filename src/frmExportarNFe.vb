@@ -281,10 +281,12 @@ Public Class frmExportarNFe
                 strLinha = strLinha & "X|9|" & vbNewLine
 
                 strLinha = strLinha & "Y|" & vbNewLine
+                ' dblDescontos is the (negative) sum of the negative items, so adding it takes the
+                ' discount off the net value.
                 strLinha = strLinha & "Y02|" & rstDados.Fields("id_fatura").Value & "|" & _
                         formatValorNFe(rstDados.Fields("valor_total").Value, 2) & "|" & _
                         IIf(dblDescontos = 0, "", (formatValorNFe(IIf((dblDescontos < 0), (dblDescontos * -1), dblDescontos), 2))) & "|" & _
-                        formatValorNFe((rstDados.Fields("valor_total").Value - dblDescontos - (dblRetCofins + dblRetCsll + dblRetIrrf + dblRetPis)), 2) & "|" & _
+                        formatValorNFe((rstDados.Fields("valor_total").Value + dblDescontos - (dblRetCofins + dblRetCsll + dblRetIrrf + dblRetPis)), 2) & "|" & _
                         vbNewLine
 
                 ' Y07 amounts come from this split of the net total, not from valor_parcela. Only
@@ -295,10 +297,11 @@ Public Class frmExportarNFe
                         dblParcela1 = dblParcelaAux
                     Else
                         dblParcelaAux = rstDados.Fields("valor_total").Value - (dblRetCofins + dblRetCsll + dblRetIrrf + dblRetPis)
-                        ' Any count other than one is split into thirds, and the third installment
-                        ' absorbs the rounding. For example, 100.00 gives 33.33, 33.33 and 33.34.
-                        dblParcela1 = Round(dblParcelaAux / 3, 2)
-                        dblParcela2 = dblParcela1
+                        ' Two installments are split in halves, the second absorbing the rounding.
+                        ' Any other count is split into thirds, and the third installment absorbs
+                        ' the rounding. For example, 100.00 gives 33.33, 33.33 and 33.34.
+                        dblParcela1 = Round(dblParcelaAux / IIf(rstDadosParcelas.RecordCount = 2, 2, 3), 2)
+                        dblParcela2 = IIf(rstDadosParcelas.RecordCount = 2, dblParcelaAux - dblParcela1, dblParcela1)
                         dblParcela3 = dblParcela2
                         dblParcela3 = dblParcela3 + (dblParcelaAux - (dblParcela1 + dblParcela2 + dblParcela3))
                     End If
@@ -416,8 +419,9 @@ Public Class frmExportarNFe
 
                 ' Inclusão das parcelas no campo `Informações adicionais:` da NFe
                 If chkExibirParcelasDanfe.Checked Then
-                    ' Rewinds the recordset, because the Y07 loop may have left it at EOF.
-                    rstDadosParcelas.MoveFirst()
+                    ' Rewinds the recordset, because the Y07 loop may have left it at EOF. An
+                    ' invoice without installments has no first row to move to.
+                    If rstDadosParcelas.RecordCount > 0 Then rstDadosParcelas.MoveFirst()
                     strLinhaParcelas = ""
                     Do While Not rstDadosParcelas.EOF
                         strParcelas = "Fatura " & Format(rstDados.Fields("id_fatura").Value, "000") & "/" & Strings.Right(rstDados.Fields("ano_fatura").Value.ToString, 2) & IIf(rstDadosParcelas.Fields("id_parcela").Value = 1, " A", IIf(rstDadosParcelas.Fields("id_parcela").Value = 2, " B", " C")) & "   -   " & Format(rstDadosParcelas.Fields("data_vencimento").Value, "dd/MM/yyyy") & "   -   " & Format(rstDadosParcelas.Fields("valor_parcela").Value, "Standard")

@@ -126,7 +126,7 @@ Public Class frmImpressaoFaturas
 
     End Sub
 
-    Private Sub txtNumFatura_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtNumFatura_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtNumFatura.KeyPress
         Call somenteInteger(e.KeyChar, txtNumFatura, False)
     End Sub
 

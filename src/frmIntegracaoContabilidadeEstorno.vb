@@ -123,6 +123,7 @@ Public Class frmIntegracaoContabilidadeEstorno
 
                 rst.MoveNext()
             End While
+            rst.Close()
         End If
 
         'Verificação do status do lote

@@ -109,6 +109,7 @@ Public Class frmIntegracaoFinanceiroEstorno
                 Application.DoEvents()
                 Rst.MoveNext()
             Loop
+            Rst.Close()
         End If
 
         If listLanctos.Items.Count > 0 Then

@@ -98,6 +98,7 @@ Public Class frmIntegracaoFinanceiroLancto
                 listLanctos.Items(listLanctos.Items.Count - 1).Checked = True
                 rs.MoveNext()
             End While
+            rs.Close()
         End If
 
         If listLanctos.Items.Count > 0 Then

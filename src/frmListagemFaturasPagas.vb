@@ -122,11 +122,12 @@ Public Class frmListagemFaturasPagas
                 rlt.SetDataSource(rsRec)
                 ' These subreport names must match the names inside RepFaturasPagas.rpt.
                 rlt.Subreports.Item("subFaturasPagas").SetDataSource(rsPar)
-                rlt.Subreports.Item("repCabecPadrao.rpt").SetDataSource(getCabecalhoRelatorio("Listagem de Faturas Pagas entre " & Format(dtpDataIni.Value, "dd/MM/yyyy") & " e " & Format(dtpDataFim.Value, "dd/MM/yyyy")))
+                ' The header and the title name the filter used: the payment dates or the billing month.
+                rlt.Subreports.Item("repCabecPadrao.rpt").SetDataSource(getCabecalhoRelatorio("Listagem de Faturas Pagas" & IIf(rbPorCompetencia.Checked, " - Competência " & Format(dtpCompetencia.Value, "MM/yyyy"), " entre " & Format(dtpDataIni.Value, "dd/MM/yyyy") & " e " & Format(dtpDataFim.Value, "dd/MM/yyyy"))))
                 rlt.Subreports.Item("total").SetDataSource(rsTot)
 
                 Dim Rpt As frmRelatorio = New frmRelatorio
-                Rpt.Text = "Listagem de Faturas Pagas - Período de " & Format(dtpDataIni.Value, "dd-MM-yyyy") & " a " & Format(dtpDataFim.Value, "dd-MM-yyyy")
+                Rpt.Text = "Listagem de Faturas Pagas - " & IIf(rbPorCompetencia.Checked, "Competência " & Format(dtpCompetencia.Value, "MM-yyyy"), "Período de " & Format(dtpDataIni.Value, "dd-MM-yyyy") & " a " & Format(dtpDataFim.Value, "dd-MM-yyyy"))
 
                 Rpt.cryRpt = rlt
                 Rpt.Show(Me)

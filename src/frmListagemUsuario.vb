@@ -53,6 +53,7 @@ Public Class frmListagemUsuario
 
             Catch ex As Exception
                 MsgBox("Não foi possível localizar o arquivo .RPT!", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly)
+                rsConsulta.Close()
                 Exit Sub
             End Try
 

@@ -200,6 +200,7 @@ Partial Class frmManutencaoLimparTabelas
         Me.Controls.Add(Me.gbTabelas)
         Me.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.KeyPreview = True
         Me.MaximizeBox = False
         Me.Name = "frmManutencaoLimparTabelas"
         Me.ShowInTaskbar = False

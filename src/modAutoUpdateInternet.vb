@@ -91,16 +91,22 @@ Module modAutoUpdateInternet
             Return
         End Try
 
-        linhasUpdateFile = File.ReadAllLines(My.Application.Info.DirectoryPath + "\update.dat")
-
         Try
-            File.Delete(My.Application.Info.DirectoryPath + "\update.dat")
-        Catch
-        End Try
+            linhasUpdateFile = File.ReadAllLines(My.Application.Info.DirectoryPath + "\update.dat")
 
-        For Each linha In linhasUpdateFile
-            If ArquivoDesatualizado(linha) Then bAtualizacaoDisp = True
-        Next
+            Try
+                File.Delete(My.Application.Info.DirectoryPath + "\update.dat")
+            Catch
+            End Try
+
+            For Each linha In linhasUpdateFile
+                If ArquivoDesatualizado(linha) Then bAtualizacaoDisp = True
+            Next
+        Catch
+            ' Lista ilegível ou com uma linha sem versão ou data válidas: como sem lista, nada a atualizar
+            strAtualizacaoDisponivel = "N"
+            Return
+        End Try
 
         If bAtualizacaoDisp = True Then
             strAtualizacaoDisponivel = "S"
@@ -124,7 +130,7 @@ Module modAutoUpdateInternet
                 If dateLocal >= File.GetLastWriteTimeUtc(My.Application.Info.DirectoryPath + "\" + remUpdateFile) Then
                     ArquivoDesatualizado = True
                 End If
-            ElseIf arrayLinha(1) > modAutoUpdateInternet.GetFileVersion(My.Application.Info.DirectoryPath + "\" + remUpdateFile) Then
+            ElseIf New Version(arrayLinha(1)) > New Version(modAutoUpdateInternet.GetFileVersion(My.Application.Info.DirectoryPath + "\" + remUpdateFile)) Then
                 ArquivoDesatualizado = True
             End If
         Else

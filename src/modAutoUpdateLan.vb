@@ -100,7 +100,6 @@ Module modAutoUpdateLan
                           vbCrLf + _
                           "Deseja continuar executando o sistema sem verificar as atualizações automáticas?", _
                           MsgBoxStyle.Critical + _
-                          MsgBoxStyle.Question + _
                           MsgBoxStyle.YesNo) = MsgBoxResult.No Then
                     End
 

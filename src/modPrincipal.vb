@@ -91,7 +91,7 @@ Module modPrincipal
     End Function
 
     Public Function SetDoubleMySql(ByVal pDouble As Double) As String
-        SetDoubleMySql = Replace(Replace(Convert.ToString(pDouble), ".", ""), ",", ".")
+        SetDoubleMySql = Convert.ToString(pDouble, Globalization.CultureInfo.InvariantCulture)
     End Function
 
     Public Function Crypt(ByVal Texto As String) As String
@@ -563,7 +563,7 @@ Module modPrincipal
 
         If Len(VlPesquisa) = 4 Then
             If Val(Right(VlPesquisa, 2)) > 50 Then
-                VlPesquisa = Format((Val(VlPesquisa / 100) + 1), "00")
+                VlPesquisa = Format((Int(VlPesquisa / 100) + 1), "00")
             Else
                 VlPesquisa = Left(VlPesquisa, 2)
             End If
@@ -762,7 +762,8 @@ Module modPrincipal
 
             Dim FluxoLeitura As System.IO.Stream = NovaResposta.GetResponseStream()
             FluxoLeitura.ReadTimeout = 10000
-            Dim Dados As Byte() = New Byte(CInt(NovaResposta.ContentLength)) {}
+            If NovaResposta.ContentLength < 0 Then FluxoLeitura = LerAteOFim(FluxoLeitura)
+            Dim Dados As Byte() = New Byte(CInt(If(NovaResposta.ContentLength < 0, FluxoLeitura.Length, NovaResposta.ContentLength))) {}
             Dim TamanhoBuffer As Integer = Dados.Length
             Dim Lidos As Integer = 0
 
@@ -776,6 +777,7 @@ Module modPrincipal
                 TamanhoBuffer = TamanhoBuffer - lidos_tmp
                 System.Windows.Forms.Application.DoEvents()
             End While
+            NovaResposta.Close()
 
             DownloadFile = New System.IO.MemoryStream(Dados, 0, Lidos)
 
@@ -806,7 +808,8 @@ Module modPrincipal
 
             Dim FluxoLeitura As System.IO.Stream = NovaResposta.GetResponseStream()
             FluxoLeitura.ReadTimeout = 10000
-            Dim Dados As Byte() = New Byte(CInt(NovaResposta.ContentLength)) {}
+            If NovaResposta.ContentLength < 0 Then FluxoLeitura = LerAteOFim(FluxoLeitura)
+            Dim Dados As Byte() = New Byte(CInt(If(NovaResposta.ContentLength < 0, FluxoLeitura.Length, NovaResposta.ContentLength))) {}
             Dim TamanhoBuffer As Integer = Dados.Length
             Dim Lidos As Integer = 0
 
@@ -850,6 +853,16 @@ Module modPrincipal
         Catch ex As Exception
             DownloadFile = ex.Message
         End Try
+    End Function
+
+    ' Function - LerAteOFim
+    ' Description - Lê uma resposta sem tamanho informado (Content-Length) até o fim e a devolve em memória
+    Private Function LerAteOFim(ByVal pFluxo As System.IO.Stream) As System.IO.Stream
+        Dim FluxoMemoria As New System.IO.MemoryStream
+        pFluxo.CopyTo(FluxoMemoria)
+        pFluxo.Close()
+        FluxoMemoria.Position = 0
+        Return FluxoMemoria
     End Function
 
     Public Sub CriarPastas(ByVal pCaminho As String)
@@ -1216,7 +1229,7 @@ Module modPrincipal
         Call Executar(strSql & "('bancos','nome','Nome','S','S',NULL,'P',100,'E',2);", True)
         Call Executar(strSql & "('bancos','agencia','Agência','S','S',NULL,'P',100,'E',3);", True)
         Call Executar(strSql & "('bancos','conta','Conta Corrente','S','S',NULL,'P',100,'E',4);", True)
-        Call Executar(strSql & "('bancos','digito','Dígito','N','S',NULL,'P',100,'E',6);", True)
+        Call Executar(strSql & "('bancos','digito','Dígito','N','S',NULL,'P',100,'E',5);", True)
         Call Executar(strSql & "('bancos','final_conta_contabil','Conta Contábil','S','S',NULL,'P',100,'E',6);", True)
         Call Executar(strSql & "('clientes','id','Código','S','S',NULL,'P',50,'D',1);", True)
         Call Executar(strSql & "('clientes','nome','Razão Social','S','S',NULL,'P',100,'E',2);", True)
@@ -1271,7 +1284,7 @@ Module modPrincipal
         'Apaga todos os itens
         pListView.Items.Clear()
 
-        pRecordSet.MoveFirst()
+        If pRecordSet.RecordCount > 0 Then pRecordSet.MoveFirst()
         'Laço de repetição
         Try
             While Not pRecordSet.EOF
@@ -1287,7 +1300,7 @@ Module modPrincipal
 
         End Try
 
-        pRecordSet.MoveFirst()
+        If pRecordSet.RecordCount > 0 Then pRecordSet.MoveFirst()
 
     End Sub
 

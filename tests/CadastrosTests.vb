@@ -80,6 +80,8 @@ Public Class CadastrosTests
         Assert.Contains("Os dados da empresa foram alterados com sucesso!", Mensagens)
         Assert.Equal("Geradora Nova Ltda", Valor("SELECT `nome` FROM `empresa`"))
         Assert.Equal("11.222.333/0001-81", Valor("SELECT `cnpj` FROM `empresa`"))
+        frm.btSalvarIeSubstTrib.PerformClick() ' nenhum estado escolhido ainda
+        Assert.Equal("Por favor, selecione um estado.", Mensagens.Last())
         frm.cmbEstadosInscEstSubstTrib.SelectedItem = "São Paulo (SP)"
         frm.txtIeSubstTrib.Text = "123456789"
         frm.btSalvarIeSubstTrib.PerformClick()
@@ -94,6 +96,7 @@ Public Class CadastrosTests
     Public Sub ClienteNovoSalvaPesquisaVinculaContatoEExclui()
         Dim principal = Entrar()
         modDatabase.Executar("INSERT INTO `contatos` (`id`, `nome`, `email`) VALUES (7, 'Maria', 'maria@exemplo.com')", True)
+        modDatabase.Executar("INSERT INTO `cod_uf_municipio` (`cod_uf`, `uf`, `cod_municipio`, `nome_municipio`) VALUES (15, 'PA', 1505502, ?)", True, "Pau D'Arco")
         principal.MenuCadastroDeClientes.PerformClick()
         Dim frm = Aberta(Of frmCadastroClientes)()
         frm.botaoNovo.PerformClick()
@@ -101,14 +104,14 @@ Public Class CadastrosTests
         frm.txtCnpj.Text = "11.444.777/0001-61"
         frm.txtEndereco.Text = "Rua A"
         frm.txtBairro.Text = "Centro"
-        frm.txtMunicipio.Text = "Goiânia"
-        frm.txtUf.Text = "GO"
+        frm.txtMunicipio.Text = "Pau D'Arco" ' município com apóstrofo
+        frm.txtUf.Text = "PA"
         frm.txtConta.Text = "112.01.1.1.01.00.001"
         frm.btProcurarContato.PerformClick()
         Escolher("7")
         Assert.Equal("Maria", frm.txtNomeContato.Text)
         frm.botaoSalvar.PerformClick()
-        Dim id = CStr(Valor("SELECT `id` FROM `clientes` WHERE `nome` = 'Cliente Um' AND `id_contato` = 7 AND `conta_contabil` = '112.01.1.1.01.00.001'"))
+        Dim id = CStr(Valor("SELECT `id` FROM `clientes` WHERE `nome` = 'Cliente Um' AND `id_contato` = 7 AND `conta_contabil` = '112.01.1.1.01.00.001' AND `cod_municipio` = 1505502"))
         frm.txtId.Text = id
         Tecla(frm.txtId, Keys.Enter)
         Assert.Equal("Cliente Um", frm.txtRazaoSocial.Text)
@@ -154,13 +157,15 @@ Public Class CadastrosTests
         frm.botaoNovo.PerformClick()
         frm.txtNome.Text = "João"
         frm.txtEmail.Text = "joao@exemplo.com"
+        frm.txtCelular.Text = "62998887777" ' celular de nove dígitos
         frm.botaoSalvar.PerformClick()
-        Dim id = CStr(Valor("SELECT `id` FROM `contatos` WHERE `nome` = 'João' AND `email` = 'joao@exemplo.com'"))
-        modDatabase.Executar("INSERT INTO `clientes` (`contrato`, `nome`, `cnpj`, `id_contato`) VALUES ('C-1', 'Cliente Um', '11.444.777/0001-61', ?)", True, id)
+        Dim id = CStr(Valor("SELECT `id` FROM `contatos` WHERE `nome` = 'João' AND `email` = 'joao@exemplo.com' AND `celular` = '(62) 99888-7777'"))
+        ' o segundo cliente vinculado não tem contrato
+        modDatabase.Executar("INSERT INTO `clientes` (`contrato`, `nome`, `cnpj`, `id_contato`) VALUES ('C-1', 'Cliente Um', '11.444.777/0001-61', ?), (NULL, 'Cliente Dois', '11.444.777/0002-42', ?)", True, id, id)
         frm.botaoProcurar.PerformClick()
         Escolher(id)
         Assert.Equal("João", frm.txtNome.Text)
-        Assert.Equal("Cliente Um", CType(frm.Controls.Find("lvClientes", True)(0), ListView).Items(0).SubItems(2).Text)
+        Assert.Equal({"Cliente Dois", "Cliente Um"}, CType(frm.Controls.Find("lvClientes", True)(0), ListView).Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(2).Text))
         frm.botaoExcluir.PerformClick()
         Assert.Equal(0L, Valor("SELECT COUNT(*) FROM `contatos`"))
     End Sub

@@ -121,6 +121,12 @@ Public Class FaturasTests
         Assert.True(frm.Enabled)
         Assert.Equal("S", Valor("SELECT `cancelada` FROM `faturas` WHERE `id_fatura` = 1"))
         Assert.Equal("Erro de digitação", Valor("SELECT `motivo` FROM `cancelamentos` WHERE `id_fatura` = 1 AND `id_parcela` = 0"))
+
+        ' a fatura cancelada não é recalculada; uma fatura nova volta a ser
+        frm.localizarFatura(1)
+        Assert.False(frm.btCalcular.Enabled)
+        frm.botaoNova.PerformClick()
+        Assert.True(frm.btCalcular.Enabled)
     End Sub
 
     <Fact>
@@ -130,22 +136,32 @@ Public Class FaturasTests
         NovoCliente()
         modDatabase.Executar("INSERT INTO `cod_uf_municipio` (`cod_uf`, `uf`, `cod_municipio`, `nome_municipio`) VALUES (52, 'GO', 5208707, 'Goiânia'), (35, 'SP', 3550308, 'São Paulo')", True)
         FaturaGravada(principal)
+        ' a fatura 1 ganha um desconto de 100,00 e fica com duas parcelas; a fatura 2 não tem parcelas
+        modDatabase.Executar("INSERT INTO `faturas_itens` (`id_fatura`, `id_tipo_item`, `descricao`, `cfop`, `quantidade`, `valor_unitario`, `valor_total`, `valor_icms`) VALUES (1, 1, 'Desconto', 6251, 1, -100, -100, 0)", True)
+        modDatabase.Executar("DELETE FROM `parcelas` WHERE `id_fatura` = 1 AND `id_parcela` = 3", True)
+        modDatabase.Executar("INSERT INTO `faturas` (`id_fatura`, `id_nfe`, `id_cliente`, `mes_fatura`, `ano_fatura`, `data_emissao`, `valor_total`, `valor_icms`, `valor_pis`, `valor_cofins`, `fornecimento`) SELECT 2, 2, 1, `mes_fatura`, `ano_fatura`, `data_emissao`, 50, 0, 0, 0, 1 FROM `faturas` WHERE `id_fatura` = 1", True)
+        modDatabase.Executar("INSERT INTO `faturas_itens` (`id_fatura`, `id_tipo_item`, `descricao`, `cfop`, `quantidade`, `valor_unitario`, `valor_total`, `valor_icms`) VALUES (2, 1, 'Energia', 6251, 5, 10, 50, 0)", True)
         Dim pasta = IO.Path.Combine(IO.Path.GetTempPath(), "nfe_" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(pasta)
 
         principal.MenuFaturasGerarNFe.PerformClick()
         Dim frm = Aberta(Of frmExportarNFe)()
         frm.btAnalisar.PerformClick()
-        Assert.Equal(1, frm.lvFaturas.CheckedItems.Count)
+        Assert.Equal(2, frm.lvFaturas.CheckedItems.Count)
         frm.txtCaminhoTxt.Text = pasta
+        frm.chkExportarParcelas.Checked = True
+        frm.chkExibirParcelasDanfe.Checked = True
         frm.botaoExportar.PerformClick()
         Assert.Contains("Arquivo exportado com sucesso!", Mensagens)
 
         Dim linhas = IO.File.ReadAllLines(IO.Directory.GetFiles(pasta).Single())
-        Assert.Equal("NOTAFISCAL|1|", linhas(0))
+        Assert.Equal("NOTAFISCAL|2|", linhas(0))
         Assert.StartsWith("B|52||Venda de Energia Eletrica|1|55|1|1|", linhas(2))
         Assert.Contains(linhas, Function(l) l.StartsWith("I|1||Energia CT-01|27160000||6251|MWh|100.0000|10.0000|1000.00|"))
         Assert.Contains(linhas, Function(l) l.StartsWith("N05|0|30|5|||1136.36|12.00|136.36|"))
+        ' líquido = total - desconto - retenções (66,48); as duas parcelas dividem o total menos as retenções
+        Assert.Contains("Y02|1|1136.36|100.00|969.88|", linhas)
+        Assert.Equal({"534.94", "534.94"}, linhas.Where(Function(l) l.StartsWith("Y07|Fatura 001/")).Select(Function(l) l.Split("|"c)(3)))
         Assert.Equal(pasta, My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Contoso Ltda\" & nomeSistema, "CaminhoNFe" & firstToUpper(Mid(mySqlDataBase, 6)), ""))
     End Sub
 
@@ -158,21 +174,49 @@ Public Class FaturasTests
 
         principal.MenuFaturasBaixaManual.PerformClick()
         Dim frm = Aberta(Of frmBaixarFatura)()
-        For Each comRetencao In {True, False}
-            CallByName(frm, "LocalizarCliente", CallType.Method, "1")
-            frm.chkRetencao.Checked = comRetencao
-            frm.btAnalisar.PerformClick()
-            CType(frm.Controls.Find("listFaturas", True)(0), ListView).Items(0).Checked = True
-            CallByName(frm, "LocalizarBanco", CallType.Method, "001")
-            frm.btBaixar.PerformClick()
-        Next
+        Dim lista = CType(frm.Controls.Find("listFaturas", True)(0), ListView)
+        Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
+        Try
+            For Each comRetencao In {True, False}
+                ' a baixa sem retenção numa estação com ponto decimal: os valores vão ao banco na mesma escala
+                If Not comRetencao Then Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+                CallByName(frm, "LocalizarCliente", CallType.Method, "1")
+                frm.chkRetencao.Checked = comRetencao
+                frm.btAnalisar.PerformClick()
+                lista.Items(0).Checked = True
+                CallByName(frm, "LocalizarBanco", CallType.Method, "001")
+                frm.btBaixar.PerformClick()
+            Next
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = cultura
+        End Try
         Assert.Equal(2, Mensagens.Where(Function(m) m = "Processo concluído!").Count)
 
         ' parcela A (378,79) com retenção de 22,16; parcela B sem retenção
         Assert.Equal(356.63D, Valor("SELECT `valor_pago` FROM `parcelas` WHERE `id_fatura` = 1 AND `id_parcela` = 1 AND `valor_retido` = 22.16 AND `id_banco` = '001' AND `conta_contabil` = '00.001'"))
-        Assert.Equal(378.79D, Valor("SELECT `valor_pago` FROM `parcelas` WHERE `id_fatura` = 1 AND `id_parcela` = 2 AND `valor_retido` = 0 AND NOT ISNULL(`data_pagamento`)"))
+        Assert.Equal(378.79D, CDec(Valor("SELECT `valor_pago` FROM `parcelas` WHERE `id_fatura` = 1 AND `id_parcela` = 2 AND `valor_retido` = 0 AND NOT ISNULL(`data_pagamento`)")))
         Assert.Equal(22.16D, Valor("SELECT SUM(`valor`) FROM `impostos` WHERE `id_fatura` = 1 AND `id_parcela` = 1"))
         Assert.Equal(0L, Valor("SELECT COUNT(*) FROM `impostos` WHERE `id_parcela` = 2"))
+
+        ' depois da baixa, o cliente agora sem retenção (código digitado sem Enter) não herda a classe anterior
+        modDatabase.Executar("UPDATE `clientes` SET `retencao` = 0 WHERE `id` = 1", True)
+        frm.txtCodigoCliente.Text = "1"
+        frm.btAnalisar.PerformClick()
+        lista.Items(0).Checked = True
+        Assert.Equal("0,00", frm.txtTotalRetencao.Text)
+
+        ' classe 2 (órgãos da União): o IRRF é gravado com a alíquota irrf_uniao; o banco digitado sem Enter é conferido
+        modDatabase.Executar("UPDATE `clientes` SET `retencao` = 2 WHERE `id` = 1", True)
+        CallByName(frm, "LocalizarCliente", CallType.Method, "1")
+        frm.btAnalisar.PerformClick()
+        lista.Items(0).Checked = True
+        frm.txtCodigoBanco.Text = "999"
+        frm.btBaixar.PerformClick()
+        Assert.Equal("Campo Código Banco é obrigatório!", Mensagens.Last())
+        frm.txtCodigoBanco.Text = "001"
+        frm.btBaixar.PerformClick()
+        Assert.Equal(4.8D, CDec(Valor("SELECT `percentual` FROM `impostos` WHERE `id_parcela` = 3 AND `descricao` = 'IRRF'")))
+        Assert.Equal("00.001", Valor("SELECT `conta_contabil` FROM `parcelas` WHERE `id_parcela` = 3"))
     End Sub
 
     <Fact>
@@ -186,6 +230,9 @@ Public Class FaturasTests
 
         principal.MenuFaturasCancelamentoDeBaixas.PerformClick()
         Dim frm = Aberta(Of frmCancelarBaixas)()
+        frm.txtCodigoCliente.Text = "abc" ' código com letras: nenhum cliente, os campos são limpos
+        CadastrosTests.Disparar(frm.txtCodigoCliente, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+        Assert.Equal("", frm.txtCodigoCliente.Text)
         CallByName(frm, "LocalizarCliente", CallType.Method, "1")
         frm.btLocalizar.PerformClick()
         Assert.Equal(1, frm.listFaturas.Items.Count)

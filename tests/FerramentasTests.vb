@@ -69,27 +69,37 @@ Public Class FerramentasTests
     <Fact>
     Public Sub VerificarAtualizacoesBaixaOArquivoNovoParaAPastaUpdate()
         Dim principal = Entrar()
-        Dim conteudo = Guid.NewGuid().ToString()
-        Using http = Servidor(New Dictionary(Of String, String) From {{"update.dat", "novo.txt;0.0.0.0;" & CStr(Date.UtcNow)}, {"novo.txt", conteudo}})
-            Responder(MsgBoxResult.Yes)
-            principal.MenuAjudaVerificarAtualizacoes.PerformClick()
-            Esperar(Function() Mensagens.Count >= 2)
-        End Using
-        Assert.Equal("Existem atualizações disponíveis!" & vbNewLine & vbNewLine & "Deseja atualizar o sistema agora?", Mensagens(0))
-        Assert.Equal(conteudo, IO.File.ReadAllText(IO.Path.Combine(My.Application.Info.DirectoryPath, "Update", "novo.txt")))
+        ' com e sem o tamanho da resposta (Content-Length); a versão 10 é mais nova que a 2.x do MySqlConnector.dll do programa
+        For Each semTamanho In {False, True}
+            Mensagens.Clear()
+            Dim conteudo = Guid.NewGuid().ToString()
+            Using http = Servidor(New Dictionary(Of String, String) From {{"update.dat", "novo.txt;0.0.0.0;" & CStr(Date.UtcNow) & vbCrLf & "MySqlConnector.dll;10.0.0.0;" & CStr(Date.UtcNow)}, {"novo.txt", conteudo}, {"MySqlConnector.dll", conteudo}}, semTamanho)
+                Responder(MsgBoxResult.Yes)
+                principal.MenuAjudaVerificarAtualizacoes.PerformClick()
+                Esperar(Function() Mensagens.Count >= 2)
+            End Using
+            Assert.Equal("Existem atualizações disponíveis!" & vbNewLine & vbNewLine & "Deseja atualizar o sistema agora?", Mensagens(0))
+            Assert.Equal(conteudo, IO.File.ReadAllText(IO.Path.Combine(My.Application.Info.DirectoryPath, "Update", "novo.txt")))
+            Assert.Equal(conteudo, IO.File.ReadAllText(IO.Path.Combine(My.Application.Info.DirectoryPath, "Update", "MySqlConnector.dll")))
+        Next
     End Sub
 
     <Fact>
     Public Sub VerificarAtualizacoesSemNadaMaisNovoInformaQueEstaAtualizado()
         Dim principal = Entrar()
-        Using http = Servidor(New Dictionary(Of String, String) From {{"update.dat", "schema.sql;0.0.0.0;" & CStr(New Date(2000, 1, 1))}})
-            Responder(MsgBoxResult.Ok)
-            principal.MenuAjudaVerificarAtualizacoes.PerformClick()
-            Esperar(Function() Mensagens.Count >= 1)
-        End Using
-        Assert.Equal({"update.dat"}, pedidos)
-        Assert.Equal({"O sistema já está atualizado!"}, Mensagens)
-        Assert.Null(Aberta(Of frmAtualizacaoAutomatica)())
+        ' uma lista sem nada mais novo, e uma com uma linha sem versão nem data
+        For Each lista In {"schema.sql;0.0.0.0;" & CStr(New Date(2000, 1, 1)), "novo.txt"}
+            Mensagens.Clear()
+            pedidos.Clear()
+            Using http = Servidor(New Dictionary(Of String, String) From {{"update.dat", lista}})
+                Responder(MsgBoxResult.Ok)
+                principal.MenuAjudaVerificarAtualizacoes.PerformClick()
+                Esperar(Function() Mensagens.Count >= 1)
+            End Using
+            Assert.Equal({"update.dat"}, pedidos)
+            Assert.Equal({"O sistema já está atualizado!"}, Mensagens)
+            Assert.Null(Aberta(Of frmAtualizacaoAutomatica)())
+        Next
     End Sub
 
     <Fact>
@@ -127,8 +137,9 @@ Public Class FerramentasTests
     Private ReadOnly pedidos As New List(Of String)
 
     ' Function - Servidor
-    ' Description - Servidor de atualização local (loopback) com os arquivos dados em /<assembly>/; aponta strRemotePath para ele
-    Private Function Servidor(ByVal arquivos As Dictionary(Of String, String)) As System.Net.HttpListener
+    ' Description - Servidor de atualização local (loopback) com os arquivos dados em /<assembly>/, sem Content-Length
+    '               (resposta em partes) se pedido; aponta strRemotePath para ele
+    Private Function Servidor(ByVal arquivos As Dictionary(Of String, String), Optional ByVal semTamanho As Boolean = False) As System.Net.HttpListener
         Dim livre As New System.Net.Sockets.TcpListener(System.Net.IPAddress.Loopback, 0)
         livre.Start()
         Dim porta = CType(livre.LocalEndpoint, System.Net.IPEndPoint).Port
@@ -144,7 +155,7 @@ Public Class FerramentasTests
                                              pedidos.Add(nome)
                                              If arquivos.ContainsKey(nome) Then
                                                  Dim dados = Text.Encoding.UTF8.GetBytes(arquivos(nome))
-                                                 ctx.Response.ContentLength64 = dados.Length
+                                                 If Not semTamanho Then ctx.Response.ContentLength64 = dados.Length
                                                  ctx.Response.OutputStream.Write(dados, 0, dados.Length)
                                              Else
                                                  ctx.Response.StatusCode = 404

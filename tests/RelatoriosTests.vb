@@ -87,6 +87,15 @@ Public Class RelatoriosTests
         Dim texto = Relatorio()
         Assert.Contains("8642", texto)
         Assert.DoesNotContain("1357", texto)
+        Assert.Equal("Listagem de Faturas Pagas - Período de 01-03-2026 a 31-03-2026", Aberta(Of frmRelatorio)().Text)
+
+        ' pelo mês de faturamento, o título e o cabeçalho dizem a competência, não as datas de pagamento
+        Aberta(Of frmRelatorio)().Close()
+        frm.rbPorCompetencia.Checked = True
+        frm.dtpCompetencia.Value = #3/1/2026#
+        frm.btImprimir.PerformClick()
+        Assert.Equal("Listagem de Faturas Pagas - Competência 03-2026", Aberta(Of frmRelatorio)().Text)
+        Assert.Contains("Listagem de Faturas Pagas - Competência 03/2026", Relatorio())
     End Sub
 
     <Fact>

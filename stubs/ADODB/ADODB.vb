@@ -176,12 +176,15 @@ Public Class Recordset
         Posicao = 0
     End Sub
 
+    ' Como no ADO, MoveFirst e MoveLast num recordset vazio (BOF e EOF) são um erro
     Public Sub MoveFirst()
+        If Linhas.Count = 0 Then Throw New InvalidOperationException("Either BOF or EOF is True, or the current record has been deleted.")
         Posicao = 0
     End Sub
 
     Public Sub MoveLast()
-        Posicao = Math.Max(Linhas.Count - 1, 0)
+        If Linhas.Count = 0 Then Throw New InvalidOperationException("Either BOF or EOF is True, or the current record has been deleted.")
+        Posicao = Linhas.Count - 1
     End Sub
 
     Public Sub MoveNext()
