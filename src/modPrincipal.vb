@@ -182,17 +182,17 @@ Module modPrincipal
     End Function
 
     Public Function GetUltimoDiaUtilDoMes(ByVal pAno As Integer, ByVal pMes As Integer) As Integer
-        Dim dblUltimoDia As Integer = DateTime.DaysInMonth(pAno, pMes)
+        Dim intUltimoDia As Integer = DateTime.DaysInMonth(pAno, pMes)
 
-        Select Case Weekday(DateSerial(pAno, pMes, dblUltimoDia), FirstDayOfWeek.Sunday) ' 1=Domingo, 2=Segunda, 3=Terça, 4=Quarta, 5=Quinta, 6=Sexta, 7=Sábado
+        Select Case Weekday(DateSerial(pAno, pMes, intUltimoDia), FirstDayOfWeek.Sunday) ' 1=Domingo, 2=Segunda, 3=Terça, 4=Quarta, 5=Quinta, 6=Sexta, 7=Sábado
             Case 1 ' Domingo
-                Return (dblUltimoDia - 2)
+                Return (intUltimoDia - 2)
 
             Case 7 ' Sábado
-                Return (dblUltimoDia - 1)
+                Return (intUltimoDia - 1)
 
             Case 2 To 6
-                Return (dblUltimoDia)
+                Return (intUltimoDia)
 
         End Select
     End Function
@@ -285,36 +285,32 @@ Module modPrincipal
         Dim percentualIrrf As Double = CDbl(IIf(aliquota = 5.85, getConfig("impostos.percentual.irrf"), getConfig("impostos.percentual.irrf_uniao")))
         Dim percentualPis As Double = CDbl(getConfig("impostos.percentual.pis"))
 
-        Dim valorConfis As Double = Math.Round(valor * (percentualCofins / 100), 2)
+        Dim valorCofins As Double = Math.Round(valor * (percentualCofins / 100), 2)
         Dim valorCsll As Double = Math.Round(valor * (percentualCsll / 100), 2)
         Dim valorIrrf As Double = Math.Round(valor * (percentualIrrf / 100), 2)
         Dim valorPis As Double = Math.Round(valor * (percentualPis / 100), 2)
 
-        Return (valorConfis + valorCsll + valorIrrf + valorPis)
+        Return (valorCofins + valorCsll + valorIrrf + valorPis)
     End Function
 
     Public Function calculaRetencaoCofins(ByVal valor As Double) As Double
         Dim percentualCofins As Double = CDbl(getConfig("impostos.percentual.cofins"))
-        Dim valorConfis As Double = Math.Round(valor * (percentualCofins / 100), 2)
-        Return (valorConfis)
+        Return Math.Round(valor * (percentualCofins / 100), 2)
     End Function
 
     Public Function calculaRetencaoCsll(ByVal valor As Double) As Double
         Dim percentualCsll As Double = CDbl(getConfig("impostos.percentual.csll"))
-        Dim valorCsll As Double = Math.Round(valor * (percentualCsll / 100), 2)
-        Return (valorCsll)
+        Return Math.Round(valor * (percentualCsll / 100), 2)
     End Function
 
     Public Function calculaRetencaoIrrf(ByVal valor As Double, ByVal aliquota As Double) As Double
         Dim percentualIrrf As Double = CDbl(IIf(aliquota = 1, getConfig("impostos.percentual.irrf"), getConfig("impostos.percentual.irrf_uniao")))
-        Dim valorIrrf As Double = Math.Round(valor * (percentualIrrf / 100), 2)
-        Return (valorIrrf)
+        Return Math.Round(valor * (percentualIrrf / 100), 2)
     End Function
 
     Public Function calculaRetencaoPis(ByVal valor As Double) As Double
         Dim percentualPis As Double = CDbl(getConfig("impostos.percentual.pis"))
-        Dim valorPis As Double = Math.Round(valor * (percentualPis / 100), 2)
-        Return (valorPis)
+        Return Math.Round(valor * (percentualPis / 100), 2)
     End Function
 
     Public Function calculaPisCofins(ByVal base As Double, ByVal indicePis As Double, ByVal indiceCofins As Double, ByVal tipo As String) As Double
@@ -452,35 +448,35 @@ Module modPrincipal
     End Sub
 
     Public Function faturaTravada(ByVal id_fatura As Integer) As String
-        Dim strAviso As String = ""
+        Dim strSql As String = ""
         Dim rs As New Recordset()
         Dim quitada As Boolean = False
         Dim contabilizada As Boolean = False
         Dim parcelaContabilizada As Boolean = False
 
-        strAviso = "SELECT COUNT(*) AS `qtdePagas` FROM `parcelas` " & _
-                   "WHERE `id_fatura` = " & id_fatura & " " & _
-                   "AND `valor_pago` > 0 "
-        If Consultar(strAviso, rs) Then
+        strSql = "SELECT COUNT(*) AS `qtdePagas` FROM `parcelas` " & _
+                 "WHERE `id_fatura` = " & id_fatura & " " & _
+                 "AND `valor_pago` > 0 "
+        If Consultar(strSql, rs) Then
             If rs.Fields("qtdePagas").Value > 0 Then
                 quitada = True
             End If
         End If
         rs.Close()
 
-        strAviso = "SELECT `data_exportacao_contabil` FROM `faturas` " & _
-                   "WHERE `id_fatura` = " & id_fatura & " "
-        If Consultar(strAviso, rs) Then
+        strSql = "SELECT `data_exportacao_contabil` FROM `faturas` " & _
+                 "WHERE `id_fatura` = " & id_fatura & " "
+        If Consultar(strSql, rs) Then
             If Not IsDBNull(rs.Fields("data_exportacao_contabil").Value) Then
                 contabilizada = True
             End If
         End If
         rs.Close()
 
-        strAviso = "SELECT COUNT(*) AS `qtdeParcelas` FROM `parcelas` " & _
-                   "WHERE `id_fatura` = " & id_fatura & " " & _
-                   "AND `data_exportacao_contabil` IS NOT NULL "
-        If Consultar(strAviso, rs) Then
+        strSql = "SELECT COUNT(*) AS `qtdeParcelas` FROM `parcelas` " & _
+                 "WHERE `id_fatura` = " & id_fatura & " " & _
+                 "AND `data_exportacao_contabil` IS NOT NULL "
+        If Consultar(strSql, rs) Then
             If rs.Fields("qtdeParcelas").Value > 0 Then
                 parcelaContabilizada = True
             End If
@@ -515,28 +511,22 @@ Module modPrincipal
 
     Public Function Extenso(ByVal NumValor As Double) As String
         'Declaração
-        Dim intContador As Integer
         Dim i As Integer
-        Dim TxtNumero(9) As String
-        Dim VlPesquisa As Object
-        Dim BlAchama As String
-        Dim BlAchama2 As Integer
+        Dim VlCentavos As Object
+        Dim TxtValor As String
+        Dim PosPonto As Integer
         Dim TxtReturn As String
-        Dim DivNumero As String
-        Dim VlDecimal As String
+        Dim VlInteiro As String
         Dim TxtExtenso(9) As String
         Dim TxtExtenso1(9) As String
         Dim Tam As Integer
-        Dim IntPega As Integer
         Dim TxtDezena As String
-        Dim TxtReturn_temp2 As String
+        Dim TxtCentena As String
         Dim contador1 As Integer
 
         Dim TxtExtenso2(9) As String
 
         Dim TxtExtenso3(9) As String
-
-        Dim TxtExtensoC As String
 
         Extenso = ""
         If NumValor = 0 Or IsDBNull(NumValor) Then Exit Function
@@ -553,32 +543,32 @@ Module modPrincipal
         TxtReturn = ""
 
         'atribui valores
-        BlAchama = Trim(Str(NumValor))
-        BlAchama2 = InStr(Trim(BlAchama), ".")
+        TxtValor = Trim(Str(NumValor))
+        PosPonto = InStr(Trim(TxtValor), ".")
 
-        VlDecimal = Trim(Left(BlAchama, IIf(BlAchama2 = 0, Len(BlAchama), BlAchama2 - 1)))
-        Tam = Len(VlDecimal)
+        VlInteiro = Trim(Left(TxtValor, IIf(PosPonto = 0, Len(TxtValor), PosPonto - 1)))
+        Tam = Len(VlInteiro)
 
-        VlPesquisa = Trim(Right(BlAchama, IIf(BlAchama2 = 0, 0, Math.Abs(BlAchama2 - Len(BlAchama)))))
+        VlCentavos = Trim(Right(TxtValor, IIf(PosPonto = 0, 0, Math.Abs(PosPonto - Len(TxtValor)))))
 
-        If Len(VlPesquisa) = 4 Then
-            If Val(Right(VlPesquisa, 2)) > 50 Then
-                VlPesquisa = Format((Int(VlPesquisa / 100) + 1), "00")
+        If Len(VlCentavos) = 4 Then
+            If Val(Right(VlCentavos, 2)) > 50 Then
+                VlCentavos = Format((Int(VlCentavos / 100) + 1), "00")
             Else
-                VlPesquisa = Left(VlPesquisa, 2)
+                VlCentavos = Left(VlCentavos, 2)
             End If
         End If
 
-        If Len(VlPesquisa) = 3 Then
-            If Val(Right(VlPesquisa, 1)) > 5 Then
-                VlPesquisa = Format((Val(VlPesquisa / 10) + 0.1), "00")
+        If Len(VlCentavos) = 3 Then
+            If Val(Right(VlCentavos, 1)) > 5 Then
+                VlCentavos = Format((Val(VlCentavos / 10) + 0.1), "00")
             Else
-                VlPesquisa = Left(VlPesquisa, 2)
+                VlCentavos = Left(VlCentavos, 2)
             End If
         End If
 
-        If Len(VlPesquisa) = 1 Then
-            VlPesquisa = VlPesquisa & "0"
+        If Len(VlCentavos) = 1 Then
+            VlCentavos = VlCentavos & "0"
         End If
 
         If Tam Mod 3 = 0 Then
@@ -589,9 +579,9 @@ Module modPrincipal
 
         i = 1
         Do While Tam > 0
-            TxtExtenso(i) = IIf(Tam > 3, Right(VlDecimal, 3), Trim(VlDecimal))
-            VlDecimal = IIf(Tam > 3, Left(VlDecimal, IIf(Tam < 3, 3, Tam) - 3), "")
-            Tam = Len(VlDecimal)
+            TxtExtenso(i) = IIf(Tam > 3, Right(VlInteiro, 3), Trim(VlInteiro))
+            VlInteiro = IIf(Tam > 3, Left(VlInteiro, IIf(Tam < 3, 3, Tam) - 3), "")
+            Tam = Len(VlInteiro)
             i = i + 1
         Loop
 
@@ -608,7 +598,7 @@ Module modPrincipal
             'correções
             If i = 2 Then
                 If Val(TxtExtenso(1)) > 0 Then
-                    If (Right(TxtExtenso(1), 2) = "00" Or Val(TxtExtenso(1)) < 100) And Val(VlPesquisa) = 0 Then
+                    If (Right(TxtExtenso(1), 2) = "00" Or Val(TxtExtenso(1)) < 100) And Val(VlCentavos) = 0 Then
                         TxtExtenso2(i) = TxtExtenso3(i)
                     End If
                     If Val(TxtExtenso(i)) = 0 Then
@@ -625,7 +615,7 @@ Module modPrincipal
             If i > 2 Then ' centena tersouma das centenas,unidades,dezenas
                 If Val(TxtExtenso1(i - 1)) = 0 Then
                     TxtExtenso2(i) = TxtExtenso2(i) & "de"
-                ElseIf Val(VlPesquisa) = 0 Then
+                ElseIf Val(VlCentavos) = 0 Then
 
                     If Val(TxtExtenso1(2)) = 0 Then
                         If Val(TxtExtenso(3)) > 0 And Val(TxtExtenso(4)) > 0 Then
@@ -670,43 +660,42 @@ Module modPrincipal
                 End If
             End If
 
-            TxtReturn_temp2 = Centena(TxtExtenso(i))
-            TxtReturn = TxtReturn & TxtReturn_temp2
+            TxtCentena = Centena(TxtExtenso(i))
+            TxtReturn = TxtReturn & TxtCentena
 
-            If TxtReturn_temp2 <> "" Then
+            If TxtCentena <> "" Then
                 TxtReturn = TxtReturn & TxtExtenso2(i)
             End If
         Next
 
-        TxtDezena = Dezena(VlPesquisa)
+        TxtDezena = Dezena(VlCentavos)
 
         If Int(NumValor) = 0 Then
-            TxtReturn = TxtReturn & TxtDezena & IIf(Val(VlPesquisa) > 1, " Centavos", " Centavo")
+            TxtReturn = TxtReturn & TxtDezena & IIf(Val(VlCentavos) > 1, " Centavos", " Centavo")
         End If
 
         If Int(NumValor) = 1 Then
-            If Val(VlPesquisa) = 0 Then
+            If Val(VlCentavos) = 0 Then
                 TxtReturn = TxtReturn & " Real"
             Else
-                TxtReturn = TxtReturn & " Real e " & TxtDezena & IIf(Val(VlPesquisa) > 1, " Centavos", " Centavo")
+                TxtReturn = TxtReturn & " Real e " & TxtDezena & IIf(Val(VlCentavos) > 1, " Centavos", " Centavo")
             End If
         End If
 
         If Int(NumValor) > 1 Then
-            If Val(VlPesquisa) = 0 Then
+            If Val(VlCentavos) = 0 Then
                 TxtReturn = TxtReturn & " Reais"
             Else
-                TxtReturn = TxtReturn & " Reais e " & IIf(Val(VlPesquisa) > 1, TxtDezena & " Centavos", TxtDezena & " Centavo")
+                TxtReturn = TxtReturn & " Reais e " & IIf(Val(VlCentavos) > 1, TxtDezena & " Centavos", TxtDezena & " Centavo")
             End If
         End If
-        TxtExtensoC = TxtReturn
-        Return TxtExtensoC
+        Return TxtReturn
 
     End Function
 
     Public Function Dezena(ByVal TxtDezena)
         Dim StrDezena As String = ""
-        Dim TxtUnidade As Integer
+        Dim intUnidade As Integer
 
         If Val(Left(TxtDezena, 1)) = 1 Then
 
@@ -735,9 +724,9 @@ Module modPrincipal
                 Case 8 : StrDezena = "Oitenta "
                 Case 9 : StrDezena = "Noventa "
             End Select
-            TxtUnidade = Val(Right(TxtDezena, 1))
+            intUnidade = Val(Right(TxtDezena, 1))
             If Val(Left(TxtDezena, 1)) <> 0 Then
-                If TxtUnidade <> 0 Then
+                If intUnidade <> 0 Then
                     StrDezena = StrDezena & "e "
                 Else
                     StrDezena = Left(StrDezena, Len(StrDezena) - 1)
