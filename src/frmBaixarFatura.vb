@@ -367,8 +367,8 @@ Public Class frmBaixarFatura
     End Sub
 
     Private Sub txtCodigoBanco_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCodigoBanco.KeyPress
-        ' Chr(13) is Enter. The lookup runs only when the box is not blank.
-        If e.KeyChar = Chr(13) Then
+        ' Enter runs the lookup, only when the box is not blank.
+        If e.KeyChar = ChrW(Keys.Enter) Then
             If Len(Trim(txtCodigoBanco.Text)) > 0 Then
                 Call LocalizarBanco(txtCodigoBanco.Text)
             End If

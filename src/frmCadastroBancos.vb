@@ -191,7 +191,7 @@ Public Class frmCadastroBancos
         Handles txtNumero.KeyPress
 
         Select Case e.KeyChar
-            Case Chr(13)
+            Case ChrW(Keys.Enter)
                 ' Enter pads the number and loads the record. SelectAll lets the next number typed
                 ' replace it.
                 Me.txtNumero.Text = Format(Val(Me.txtNumero.Text), "000")

@@ -8,8 +8,7 @@ Public Class frmCadastroClientes
         If usuario.tipoAcesso = "Administrador" Then
             LimparCamposCliente()
         Else
-            ' 48 shows the exclamation icon with only an OK button.
-            MsgBox("Sua conta é limitada!" & vbCrLf & vbCrLf & "Você não pode efetuar alterações no cadastro de clientes.", 48)
+            MsgBox("Sua conta é limitada!" & vbCrLf & vbCrLf & "Você não pode efetuar alterações no cadastro de clientes.", MsgBoxStyle.Exclamation)
         End If
     End Sub
 
@@ -17,7 +16,7 @@ Public Class frmCadastroClientes
         If usuario.tipoAcesso = "Administrador" Then
             SalvarCliente()
         Else
-            MsgBox("Sua conta é limitada!" & vbCrLf & vbCrLf & "Você não pode efetuar alterações no cadastro de clientes.", 48)
+            MsgBox("Sua conta é limitada!" & vbCrLf & vbCrLf & "Você não pode efetuar alterações no cadastro de clientes.", MsgBoxStyle.Exclamation)
         End If
     End Sub
 
@@ -25,7 +24,7 @@ Public Class frmCadastroClientes
         If usuario.tipoAcesso = "Administrador" Then
             ExcluirCliente()
         Else
-            MsgBox("Sua conta é limitada!" & vbCrLf & vbCrLf & "Você não pode efetuar alterações no cadastro de clientes.", 48)
+            MsgBox("Sua conta é limitada!" & vbCrLf & vbCrLf & "Você não pode efetuar alterações no cadastro de clientes.", MsgBoxStyle.Exclamation)
         End If
     End Sub
 
@@ -102,7 +101,7 @@ Public Class frmCadastroClientes
         Dim codMunicipio As String
 
         If Trim(txtRazaoSocial.Text) = "" Then
-            MsgBox("Por favor, digite o nome do cliente!", 48)
+            MsgBox("Por favor, digite o nome do cliente!", MsgBoxStyle.Exclamation)
             txtRazaoSocial.Focus()
             Exit Sub
         End If
@@ -111,31 +110,31 @@ Public Class frmCadastroClientes
         ' as under a Brazilian culture. Under a culture with another group separator the text
         ' differs, and this blank check never matches.
         If txtCnpj.Text = "  .   .   /    -" Then
-            MsgBox("Por favor, digite o CNPJ do cliente!", 48)
+            MsgBox("Por favor, digite o CNPJ do cliente!", MsgBoxStyle.Exclamation)
             txtCnpj.Focus()
             Exit Sub
         End If
 
         If Trim(txtEndereco.Text) = "" Then
-            MsgBox("Por favor, digite o endereço do cliente!", 48)
+            MsgBox("Por favor, digite o endereço do cliente!", MsgBoxStyle.Exclamation)
             txtEndereco.Focus()
             Exit Sub
         End If
 
         If Trim(txtBairro.Text) = "" Then
-            MsgBox("Por favor, digite o bairro do cliente!", 48)
+            MsgBox("Por favor, digite o bairro do cliente!", MsgBoxStyle.Exclamation)
             txtBairro.Focus()
             Exit Sub
         End If
 
         If Trim(txtMunicipio.Text) = "" Then
-            MsgBox("Por favor, digite o município do cliente!", 48)
+            MsgBox("Por favor, digite o município do cliente!", MsgBoxStyle.Exclamation)
             txtMunicipio.Focus()
             Exit Sub
         End If
 
         If Trim(txtUf.Text) = "" Then
-            MsgBox("Por favor, digite o UF do cliente!", 48)
+            MsgBox("Por favor, digite o UF do cliente!", MsgBoxStyle.Exclamation)
             txtUf.Focus()
             Exit Sub
         End If
@@ -144,7 +143,7 @@ Public Class frmCadastroClientes
 
         ' getCodMunicipio signals an unknown municipality with -1.
         If codMunicipio = -1 Then
-            MsgBox("O sistema não pode encontrar o código do município digitado." & vbCrLf & vbCrLf & "Por favor, verifique o município e tente novamente.", 48)
+            MsgBox("O sistema não pode encontrar o código do município digitado." & vbCrLf & vbCrLf & "Por favor, verifique o município e tente novamente.", MsgBoxStyle.Exclamation)
             txtMunicipio.Focus()
             Exit Sub
         End If
@@ -153,7 +152,7 @@ Public Class frmCadastroClientes
 
         ' getCodUf signals an unknown UF with -1.
         If codUf = -1 Then
-            MsgBox("O sistema não pode encontrar o código da UF digitada." & vbCrLf & vbCrLf & "Por favor, verifique a UF e tente novamente.", 48)
+            MsgBox("O sistema não pode encontrar o código da UF digitada." & vbCrLf & vbCrLf & "Por favor, verifique a UF e tente novamente.", MsgBoxStyle.Exclamation)
             txtUf.Focus()
             Exit Sub
         End If
@@ -161,7 +160,7 @@ Public Class frmCadastroClientes
         ' Same rule as the CNPJ check: this literal is the empty account mask as rendered with '.'
         ' group separators.
         If txtConta.Text = "   .  . . .  .  ." Then
-            MsgBox("Por favor, digite a conta contábil do cliente!", 48)
+            MsgBox("Por favor, digite a conta contábil do cliente!", MsgBoxStyle.Exclamation)
             txtConta.Focus()
             Exit Sub
         End If
@@ -169,7 +168,7 @@ Public Class frmCadastroClientes
         ' This is checked last, after all required-field checks, and receives the masked text with
         ' its literals.
         If validaCnpj(txtCnpj.Text) = False Then
-            MsgBox("O CNPJ digitado é inválido!" & vbCrLf & vbCrLf & "Por favor, digite um CNPJ válido.", 48)
+            MsgBox("O CNPJ digitado é inválido!" & vbCrLf & vbCrLf & "Por favor, digite um CNPJ válido.", MsgBoxStyle.Exclamation)
             txtCnpj.Focus()
             Exit Sub
         End If
@@ -249,8 +248,7 @@ Public Class frmCadastroClientes
         ' message.
         If Len(Trim(txtId.Text)) = 0 Then Exit Sub
 
-        ' 36 combines Yes/No buttons (4) with the question icon (32).
-        If MsgBox("Tem certeza de que deseja excluir o cliente `" & txtRazaoSocial.Text & "`?", 36) = MsgBoxResult.Yes Then
+        If MsgBox("Tem certeza de que deseja excluir o cliente `" & txtRazaoSocial.Text & "`?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
             sql = "DELETE FROM clientes WHERE id = '" & EscaparSql(txtId.Text) & "' "
             Executar(sql, True)
             GravaRastreamento("Excluiu o cliente `" & txtRazaoSocial.Text & "`.")

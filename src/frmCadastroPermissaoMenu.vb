@@ -381,7 +381,7 @@ Public Class frmCadastroPermissaoMenu
     Private Sub txtCodigo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCodigo.KeyPress
 
         ' Enter loads the typed code. Leaving the field loads it again.
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ChrW(Keys.Enter) Then
 
             localizarPerfil(txtCodigo.Text)
 

@@ -138,7 +138,7 @@ Public Class frmImpressaoFaturas
 
         ' Por fatura...
         If rbPorFatura.Checked And txtNumFatura.Text = "" Then
-            MsgBox("Informe o número da fatura!", 48, Nothing)
+            MsgBox("Informe o número da fatura!", MsgBoxStyle.Exclamation, Nothing)
             Exit Sub
         End If
 
@@ -192,10 +192,10 @@ Public Class frmImpressaoFaturas
             And modDatabase.Consultar(strSQLFornecedor, rsFornecedor) Then
             If rsFaturas.RecordCount = 0 Then
                 If rbPorCompetencia.Checked Then
-                    MsgBox("Não existem faturas no período informado!", 48, Nothing)
+                    MsgBox("Não existem faturas no período informado!", MsgBoxStyle.Exclamation, Nothing)
                     Exit Sub
                 Else
-                    MsgBox("A fatura especificada não foi encontrada!", 48, Nothing)
+                    MsgBox("A fatura especificada não foi encontrada!", MsgBoxStyle.Exclamation, Nothing)
                     Exit Sub
                 End If
             End If
@@ -203,7 +203,7 @@ Public Class frmImpressaoFaturas
                 ' The report file must sit in the application folder.
                 cryRpt.Load(My.Application.Info.DirectoryPath + "\" + "repImpressaoFaturas.rpt")
             Catch ex As Exception
-                MsgBox("Não foi possível localizar o arquivo `repImpressaoFaturas.rpt`!", 16, Nothing)
+                MsgBox("Não foi possível localizar o arquivo `repImpressaoFaturas.rpt`!", MsgBoxStyle.Critical, Nothing)
                 Exit Sub
             End Try
             cryRpt.Subreports("cabFatEmpresa").SetDataSource(rsEmpresa)

@@ -362,8 +362,8 @@ Module modPrincipal
         If pKeyAscii < "0" Or pKeyAscii > "9" Then ' CASO O USUÁRIO DIGITE UM CARACTER DIFERENTE DE 0..9
 
             ' Permite - ou BackSpace
-            If pKeyAscii <> "-" And pKeyAscii <> Chr(8) Then ' CASO O USUÁRIO DIGITE UM CARACTER DIFERENTE DE -
-                pKeyAscii = Chr(0)
+            If pKeyAscii <> "-" And pKeyAscii <> ChrW(Keys.Back) Then ' CASO O USUÁRIO DIGITE UM CARACTER DIFERENTE DE -
+                pKeyAscii = ControlChars.NullChar
                 Exit Sub
             End If
 
@@ -373,10 +373,10 @@ Module modPrincipal
                     If pTextBox.Text = "" Then
                         pKeyAscii = "-"
                     ElseIf pTextBox.Text.Length > 0 Then
-                        pKeyAscii = Chr(0)
+                        pKeyAscii = ControlChars.NullChar
                     End If
                 Else
-                    pKeyAscii = Chr(0)
+                    pKeyAscii = ControlChars.NullChar
                 End If
             End If
         End If
@@ -393,7 +393,7 @@ Module modPrincipal
         strCaracteres = strCaracteres & "abcdefghijklmnopqrstuvwxyz"
         strCaracteres = strCaracteres & "ABCDEFGHIJKLMNOPQRSTUVWXYZ"
         strCaracteres = strCaracteres & "1234567890"
-        strCaracteres = strCaracteres & "!@#$%&*()-_=+[{]}\|;:,<.>/?" & Chr(8) & " "
+        strCaracteres = strCaracteres & "!@#$%&*()-_=+[{]}\|;:,<.>/?" & ChrW(Keys.Back) & " "
         For i = 1 To strCaracteres.Length
             If pKeyChar = Mid(strCaracteres, i, 1) Then
                 blnExiste = True
@@ -412,8 +412,8 @@ Module modPrincipal
         ' Permite números de 0 a 9
         If pKeyAscii < "0" Or pKeyAscii > "9" Then ' CASO O USUÁRIO DIGITE UM CARACTER DIFERENTE DE 0..9
             ' Permite , ou . (o ponto é convertido para virgula) ou BackSpace
-            If pKeyAscii <> "." And pKeyAscii <> "," And pKeyAscii <> "-" And pKeyAscii <> Chr(8) Then ' CASO O USUÁRIO DIGITE UM CARACTER DIFERENTE DE ,
-                pKeyAscii = Chr(0)
+            If pKeyAscii <> "." And pKeyAscii <> "," And pKeyAscii <> "-" And pKeyAscii <> ChrW(Keys.Back) Then ' CASO O USUÁRIO DIGITE UM CARACTER DIFERENTE DE ,
+                pKeyAscii = ControlChars.NullChar
                 Exit Sub
             End If
 
@@ -426,9 +426,9 @@ Module modPrincipal
                 If pTextBox.Text = "" Then
                     pTextBox.Text = "0,"
                     pTextBox.SelectionStart = pTextBox.Text.Length
-                    pKeyAscii = Chr(0)
+                    pKeyAscii = ControlChars.NullChar
                 ElseIf pTextBox.Text.Contains(",") Then
-                    pKeyAscii = Chr(0)
+                    pKeyAscii = ControlChars.NullChar
                 End If
             End If
 
@@ -438,10 +438,10 @@ Module modPrincipal
                     If pTextBox.Text = "" Then
                         pKeyAscii = "-"
                     ElseIf pTextBox.Text.Length > 0 Then
-                        pKeyAscii = Chr(0)
+                        pKeyAscii = ControlChars.NullChar
                     End If
                 Else
-                    pKeyAscii = Chr(0)
+                    pKeyAscii = ControlChars.NullChar
                 End If
             End If
         End If
