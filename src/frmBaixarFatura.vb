@@ -106,7 +106,7 @@ Public Class frmBaixarFatura
         txtDadosBanco.Text = ""
         txtTotalLiquido.Text = "0,00"
     End Sub
-    Private Sub Desabilitar(ByVal estado As Boolean)
+    Private Sub Habilitar(ByVal estado As Boolean)
         dtpDataBaixa.Enabled = estado
         txtCodigoBanco.Enabled = estado
         txtCodigoCliente.Enabled = estado
@@ -221,19 +221,19 @@ Public Class frmBaixarFatura
         For I As Integer = 0 To listFaturas.Items.Count - 1
             If listFaturas.Items(I).Checked = True Then
                 If chkRetencao.Checked = True Then
-                    pis = calculaRetencaoCofins(CDbl(listFaturas.Items(I).SubItems(4).Text))
-                    cofins = calculaRetencaoCsll(CDbl(listFaturas.Items(I).SubItems(4).Text))
-                    csll = calculaRetencaoIrrf(CDbl(listFaturas.Items(I).SubItems(4).Text), id_retencao)
-                    irrf = calculaRetencaoPis(CDbl(listFaturas.Items(I).SubItems(4).Text))
+                    cofins = calculaRetencaoCofins(CDbl(listFaturas.Items(I).SubItems(4).Text))
+                    csll = calculaRetencaoCsll(CDbl(listFaturas.Items(I).SubItems(4).Text))
+                    irrf = calculaRetencaoIrrf(CDbl(listFaturas.Items(I).SubItems(4).Text), id_retencao)
+                    pis = calculaRetencaoPis(CDbl(listFaturas.Items(I).SubItems(4).Text))
                 End If
                 valor_total = CDbl(listFaturas.Items(I).SubItems(4).Text)
-                valor_total -= pis + cofins + csll + irrf
+                valor_total -= cofins + csll + irrf + pis
                 strSql = "UPDATE `parcelas` SET "
                 strSql = strSql & "`data_pagamento` = '" & Format(dtpDataBaixa.Value, "yyyy-MM-dd") & "', "
                 ' SetDoubleMySql writes the Double with a "." decimal point whatever the culture,
                 ' e.g. 1234,5 becomes "1234.5".
                 strSql = strSql & "`valor_pago` = " & SetDoubleMySql(valor_total) & ", "
-                strSql = strSql & "`valor_retido` = " & SetDoubleMySql(pis + cofins + csll + irrf) & ", "
+                strSql = strSql & "`valor_retido` = " & SetDoubleMySql(cofins + csll + irrf + pis) & ", "
                 ' The bank code is padded to three digits, e.g. "7" becomes "007".
                 strSql = strSql & "`id_banco` = '" & Format(Val(txtCodigoBanco.Text), "000") & "', "
                 strSql = strSql & "`conta_contabil` = '" & Conta_Contabil & "' "
@@ -263,20 +263,18 @@ Public Class frmBaixarFatura
     Private Sub CalcularImpostos(ByVal valor_total As Double)
         listRetencao.Items.Clear()
         Dim cofins, csll, irrf, pis As Double
-        Dim ipercent_pis, ipercent_cofins, ipercent_csll, ipercent_irrf As Double
-        ipercent_pis = getConfig("impostos.percentual.pis")
-        ipercent_cofins = getConfig("impostos.percentual.cofins")
-        ipercent_csll = getConfig("impostos.percentual.csll")
-        Dim class_retencao As Integer = id_retencao
-        Select Case class_retencao
+        Dim percentualPis, percentualCofins, percentualCsll, percentualIrrf As Double
+        percentualPis = getConfig("impostos.percentual.pis")
+        percentualCofins = getConfig("impostos.percentual.cofins")
+        percentualCsll = getConfig("impostos.percentual.csll")
+        Select Case id_retencao
             ' Class 1 uses the irrf rate, and every other value uses irrf_uniao. Here this only
             ' affects the label text.
             Case 1 ' PF e PJ
-                ipercent_irrf = getConfig("impostos.percentual.irrf")
+                percentualIrrf = getConfig("impostos.percentual.irrf")
             Case Else ' Órgãos da União
-                ipercent_irrf = getConfig("impostos.percentual.irrf_uniao")
+                percentualIrrf = getConfig("impostos.percentual.irrf_uniao")
         End Select
-        Dim total_liq As Double
 
         pis = calculaRetencaoPis(valor_total)
         cofins = calculaRetencaoCofins(valor_total)
@@ -285,19 +283,18 @@ Public Class frmBaixarFatura
 
         txtTotalRetencao.Text = Format(pis + cofins + csll + irrf, "Standard")
 
-        lsRetencoes = listRetencao.Items.Add("PIS (" & ipercent_pis & "%)")
+        lsRetencoes = listRetencao.Items.Add("PIS (" & percentualPis & "%)")
         lsRetencoes.SubItems.Add(Format(pis, "Standard"))
-        lsRetencoes = listRetencao.Items.Add("COFINS (" & ipercent_cofins & "%)")
+        lsRetencoes = listRetencao.Items.Add("COFINS (" & percentualCofins & "%)")
         lsRetencoes.SubItems.Add(Format(cofins, "Standard"))
-        lsRetencoes = listRetencao.Items.Add("CSLL (" & ipercent_csll & "%)")
+        lsRetencoes = listRetencao.Items.Add("CSLL (" & percentualCsll & "%)")
         lsRetencoes.SubItems.Add(Format(csll, "Standard"))
-        lsRetencoes = listRetencao.Items.Add("IRRF (" & ipercent_irrf & "%)")
+        lsRetencoes = listRetencao.Items.Add("IRRF (" & percentualIrrf & "%)")
         lsRetencoes.SubItems.Add(Format(irrf, "Standard"))
 
         ' Net value is gross minus retention, both read back from their boxes. For example,
         ' 1.000,00 - 46,50 = 953,50.
-        total_liq = CDbl(txtValorTotal.Text) - CDbl(txtTotalRetencao.Text)
-        txtTotalLiquido.Text = Format(total_liq, "Standard")
+        txtTotalLiquido.Text = Format(CDbl(txtValorTotal.Text) - CDbl(txtTotalRetencao.Text), "Standard")
     End Sub
 
     Private Sub listFaturas_ItemCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckEventArgs) Handles listFaturas.ItemCheck
