@@ -378,10 +378,7 @@ Public Class frmCadastroClientes
         LimparCamposContato()
     End Sub
 
-    ''' <summary>
-    ''' The Handles clause binds this to txtContrato, whatever the method name says.
-    ''' </summary>
-    Private Sub txtCodigoOns_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtContrato.GotFocus
+    Private Sub txtContrato_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtContrato.GotFocus
         txtContrato.SelectAll()
     End Sub
 
@@ -413,7 +410,7 @@ Public Class frmCadastroClientes
         txtBairro.SelectAll()
     End Sub
 
-    Private Sub txtCidade_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMunicipio.GotFocus
+    Private Sub txtMunicipio_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMunicipio.GotFocus
         txtMunicipio.SelectAll()
     End Sub
 

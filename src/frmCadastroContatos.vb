@@ -18,7 +18,7 @@ Public Class frmCadastroContatos
     Private Sub botaoSalvar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles botaoSalvar.Click
         If usuario.tipoAcesso = "Administrador" Then
             'Efetua a gravação dos dados
-            SalvarUsuario()
+            SalvarContato()
         Else
             MsgBox("Sua conta é limitada!" & vbCrLf & vbCrLf & _
                    "Você não pode efetuar alterações no cadastro de contatos.", MsgBoxStyle.Exclamation)
@@ -28,7 +28,7 @@ Public Class frmCadastroContatos
     Private Sub botaoExcluir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles botaoExcluir.Click
         If usuario.tipoAcesso = "Administrador" Then
             'Executa a exclusão do registro
-            ExcluirUsuario()
+            ExcluirContato()
         Else
             MsgBox("Sua conta é limitada!" & vbCrLf & vbCrLf & _
                    "Você não pode efetuar alterações no cadastro de contatos.", MsgBoxStyle.Exclamation)
@@ -82,7 +82,7 @@ Public Class frmCadastroContatos
     ''' Admin-only entry point (checked by the caller). A blank or all-space name stops the save.
     ''' After saving, the fields are cleared, so the saved contact is no longer shown.
     ''' </summary>
-    Private Sub SalvarUsuario()
+    Private Sub SalvarContato()
         'Verifica se o nome foi preenchido
         If Trim(txtNome.Text) = "" Then
             MsgBox("Por favor, digite o nome do contato!", MsgBoxStyle.Exclamation)
@@ -137,7 +137,7 @@ Public Class frmCadastroContatos
     ''' <summary>
     ''' Does nothing when no contact is loaded. The row is deleted only after the user answers Yes.
     ''' </summary>
-    Private Sub ExcluirUsuario()
+    Private Sub ExcluirContato()
         Dim sSQL As String = ""
         'Verifica se o campo do código está preenchido
         If Len(Trim(txtId.Text)) <> 0 Then

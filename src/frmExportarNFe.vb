@@ -601,7 +601,7 @@ Public Class frmExportarNFe
         unCheckAllListViewItens(Me.lvFaturas)
     End Sub
 
-    Private Sub optExibirParcelasDanfe_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles chkExibirParcelasDanfe.CheckedChanged
+    Private Sub chkExibirParcelasDanfe_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles chkExibirParcelasDanfe.CheckedChanged
         setConfig("sistema.nfe.exibirParcelasDanfe", IIf(Me.chkExibirParcelasDanfe.Checked, "S", "N"), "")
     End Sub
 

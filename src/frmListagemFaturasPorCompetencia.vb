@@ -99,7 +99,7 @@ Public Class frmListagemFaturasPorCompetencia
         frmAguarde.Dispose()
     End Sub
 
-    Private Sub frmFaturasEmAberto_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frmListagemFaturasPorCompetencia_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Owner is only set when the form is opened with an owner.
         Me.Owner.BringToFront()
     End Sub
