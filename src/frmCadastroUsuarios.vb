@@ -91,7 +91,7 @@ Public Class frmCadastroUsuarios
 
     Private Sub SalvarUsuario()
 
-        Dim ini_sql As String = ""
+        Dim sql As String = ""
 
         If Trim(txtNomeCompleto.Text) = "" Then
 
@@ -177,15 +177,15 @@ Public Class frmCadastroUsuarios
 
         If Len(Trim(txtId.Text)) = 0 Then
 
-            Dim rub_ConsultaLogin As Recordset = New Recordset
+            Dim rsConsultaLogin As Recordset = New Recordset
 
-            ini_sql = "SELECT * "
-            ini_sql = ini_sql & "FROM `" & strPrefixoTabelas & "`.`usuarios` "
-            ini_sql = ini_sql & "WHERE `login` = '" & EscaparTexto(txtLogin.Text) & "' "
+            sql = "SELECT * "
+            sql = sql & "FROM `" & strPrefixoTabelas & "`.`usuarios` "
+            sql = sql & "WHERE `login` = '" & EscaparTexto(txtLogin.Text) & "' "
 
-            Consultar(ini_sql, rub_ConsultaLogin)
+            Consultar(sql, rsConsultaLogin)
 
-            If rub_ConsultaLogin.RecordCount > 0 Then
+            If rsConsultaLogin.RecordCount > 0 Then
 
                 MsgBox("O login digitado já existe." & vbCrLf & vbCrLf & "Por favor, selecione um login diferente.", MsgBoxStyle.ApplicationModal + MsgBoxStyle.Exclamation)
 
@@ -195,24 +195,24 @@ Public Class frmCadastroUsuarios
 
             End If
 
-            ini_sql = "INSERT INTO `" & strPrefixoTabelas & "`.`usuarios` SET "
-            ini_sql = ini_sql & "`nome`  = '" & EscaparTexto(txtNomeCompleto.Text) & "', "
-            ini_sql = ini_sql & "`login` = '" & EscaparTexto(txtLogin.Text) & "', "
-            ini_sql = ini_sql & "`senha` = '" & Crypt(txtSenha.Text) & "', "
-            ini_sql = ini_sql & "`perfil_menu` = " & Microsoft.VisualBasic.Left(cbPerfilMenu.Text, 2) & ", "
-            ini_sql = ini_sql & "`administrador` = " & rbAdministrador.Checked & " "
+            sql = "INSERT INTO `" & strPrefixoTabelas & "`.`usuarios` SET "
+            sql = sql & "`nome`  = '" & EscaparTexto(txtNomeCompleto.Text) & "', "
+            sql = sql & "`login` = '" & EscaparTexto(txtLogin.Text) & "', "
+            sql = sql & "`senha` = '" & Crypt(txtSenha.Text) & "', "
+            sql = sql & "`perfil_menu` = " & Microsoft.VisualBasic.Left(cbPerfilMenu.Text, 2) & ", "
+            sql = sql & "`administrador` = " & rbAdministrador.Checked & " "
 
-            Executar(ini_sql, True)
+            Executar(sql, True)
 
-            Dim rub_DadosUsuario As Recordset = New Recordset
+            Dim rsDadosUsuario As Recordset = New Recordset
 
-            ini_sql = "SELECT LAST_INSERT_ID() AS `ultimoId` "
+            sql = "SELECT LAST_INSERT_ID() AS `ultimoId` "
 
-            Consultar(ini_sql, rub_DadosUsuario)
+            Consultar(sql, rsDadosUsuario)
 
-            If (rub_DadosUsuario.RecordCount > 0) Then
+            If (rsDadosUsuario.RecordCount > 0) Then
 
-                GravarPermissoes(CInt(rub_DadosUsuario.Fields("ultimoId").Value))
+                GravarPermissoes(CInt(rsDadosUsuario.Fields("ultimoId").Value))
 
             End If
 
@@ -220,14 +220,14 @@ Public Class frmCadastroUsuarios
 
         Else
 
-            ini_sql = "UPDATE `" & strPrefixoTabelas & "`.`usuarios` SET "
-            ini_sql = ini_sql & "`nome` = '" & EscaparTexto(txtNomeCompleto.Text) & "', "
-            ini_sql = ini_sql & "`senha` = '" & Crypt(txtSenha.Text) & "', "
-            ini_sql = ini_sql & "`perfil_menu` = " & Microsoft.VisualBasic.Left(cbPerfilMenu.Text, 2) & ", "
-            ini_sql = ini_sql & "`administrador` = " & IIf(rbAdministrador.Checked = True, 1, 0) & " "
-            ini_sql = ini_sql & "WHERE `id` = " & txtId.Text & " "
+            sql = "UPDATE `" & strPrefixoTabelas & "`.`usuarios` SET "
+            sql = sql & "`nome` = '" & EscaparTexto(txtNomeCompleto.Text) & "', "
+            sql = sql & "`senha` = '" & Crypt(txtSenha.Text) & "', "
+            sql = sql & "`perfil_menu` = " & Microsoft.VisualBasic.Left(cbPerfilMenu.Text, 2) & ", "
+            sql = sql & "`administrador` = " & IIf(rbAdministrador.Checked = True, 1, 0) & " "
+            sql = sql & "WHERE `id` = " & txtId.Text & " "
 
-            Executar(ini_sql, True)
+            Executar(sql, True)
 
             If usuario.login = txtLogin.Text Then
 
@@ -247,7 +247,7 @@ Public Class frmCadastroUsuarios
 
     Private Sub ExcluirUsuario()
 
-        Dim ini_sql As String = ""
+        Dim sql As String = ""
 
         If Len(Trim(txtId.Text)) = 0 Then
 
@@ -257,9 +257,9 @@ Public Class frmCadastroUsuarios
 
         If MsgBox("Tem certeza de que deseja excluir o usuário `" & txtLogin.Text & "`?", MsgBoxStyle.ApplicationModal + MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
 
-            ini_sql = "DELETE FROM `" & strPrefixoTabelas & "`.`usuarios` WHERE `id` = " & txtId.Text & " "
+            sql = "DELETE FROM `" & strPrefixoTabelas & "`.`usuarios` WHERE `id` = " & txtId.Text & " "
 
-            Executar(ini_sql, True)
+            Executar(sql, True)
 
             GravaRastreamento("Excluiu o usuário `" & txtLogin.Text & "`.")
 
@@ -271,8 +271,8 @@ Public Class frmCadastroUsuarios
 
     Public Sub LocalizarUsuario(ByVal codigo As Integer)
 
-        Dim rubDados As New Recordset
-        Dim rubPermissao As New Recordset
+        Dim rsDados As New Recordset
+        Dim rsPermissao As New Recordset
 
         Dim sql As String = ""
 
@@ -280,52 +280,52 @@ Public Class frmCadastroUsuarios
         sql = sql & "FROM `" & strPrefixoTabelas & "`.`usuarios` "
         sql = sql & "WHERE `id` = " & codigo & " "
 
-        Consultar(sql, rubDados)
+        Consultar(sql, rsDados)
 
-        If rubDados.RecordCount > 0 Then
+        If rsDados.RecordCount > 0 Then
 
-            txtId.Text = rubDados.Fields("id").Value
-            txtNomeCompleto.Text = CStr(rubDados.Fields("nome").Value)
-            txtLogin.Text = CStr(rubDados.Fields("login").Value)
-            txtSenha.Text = Crypt(CStr(rubDados.Fields("senha").Value))
-            txtConfirmacaoSenha.Text = Crypt(CStr(rubDados.Fields("senha").Value))
-            If IsDBNull(rubDados.Fields("perfil_menu").Value) Then
+            txtId.Text = rsDados.Fields("id").Value
+            txtNomeCompleto.Text = CStr(rsDados.Fields("nome").Value)
+            txtLogin.Text = CStr(rsDados.Fields("login").Value)
+            txtSenha.Text = Crypt(CStr(rsDados.Fields("senha").Value))
+            txtConfirmacaoSenha.Text = Crypt(CStr(rsDados.Fields("senha").Value))
+            If IsDBNull(rsDados.Fields("perfil_menu").Value) Then
                 cbPerfilMenu.SelectedIndex = -1
             Else
-                cbPerfilMenu.SelectedIndex = cbPerfilMenu.FindString(Format(CInt(rubDados.Fields("perfil_menu").Value), "00"))
+                cbPerfilMenu.SelectedIndex = cbPerfilMenu.FindString(Format(CInt(rsDados.Fields("perfil_menu").Value), "00"))
             End If
-            txtUltimoAcesso.Text = rubDados.Fields("ultimo_acesso").Value.ToString
-            rbAdministrador.Checked = CBool(rubDados.Fields("administrador").Value)
-            rbLimitado.Checked = IIf(rubDados.Fields("administrador").Value = 1, 0, 1)
+            txtUltimoAcesso.Text = rsDados.Fields("ultimo_acesso").Value.ToString
+            rbAdministrador.Checked = CBool(rsDados.Fields("administrador").Value)
+            rbLimitado.Checked = IIf(rsDados.Fields("administrador").Value = 1, 0, 1)
             txtLogin.Enabled = False
 
             ListarEmpresas()
 
             sql = "SELECT `empresa`, `permissao` "
             sql &= "FROM `" & strPrefixoTabelas & "`.`usuarios_empresas` "
-            sql &= "WHERE `id_usuario` = " & rubDados.Fields("id").Value & " "
+            sql &= "WHERE `id_usuario` = " & rsDados.Fields("id").Value & " "
             sql &= "ORDER BY `empresa` "
 
-            Consultar(sql, rubPermissao)
+            Consultar(sql, rsPermissao)
 
-            If rubPermissao.RecordCount > 0 Then
+            If rsPermissao.RecordCount > 0 Then
 
-                rubPermissao.MoveLast()
-                rubPermissao.MoveFirst()
+                rsPermissao.MoveLast()
+                rsPermissao.MoveFirst()
 
-                While Not rubPermissao.EOF
+                While Not rsPermissao.EOF
 
                     For i As Integer = 0 To lvEmpresas.Items.Count - 1
 
-                        If lvEmpresas.Items(i).Text = rubPermissao.Fields("empresa").Value Then
+                        If lvEmpresas.Items(i).Text = rsPermissao.Fields("empresa").Value Then
 
-                            lvEmpresas.Items(i).Checked = CBool(rubPermissao.Fields("permissao").Value)
+                            lvEmpresas.Items(i).Checked = CBool(rsPermissao.Fields("permissao").Value)
 
                         End If
 
                     Next
 
-                    rubPermissao.MoveNext()
+                    rsPermissao.MoveNext()
 
                 End While
 
@@ -337,27 +337,27 @@ Public Class frmCadastroUsuarios
 
     Private Sub ListarEmpresas()
 
-        Dim rub_ListarEmpresas As Recordset
-        Dim ini_sql As String = ""
+        Dim rsEmpresas As Recordset
+        Dim sql As String = ""
 
-        ini_sql = "SELECT `schema_name` FROM `information_schema`.`SCHEMATA` WHERE LEFT(`SCHEMA_NAME`, " & Len(strPrefixoTabelas) + 1 & ") = '" & strPrefixoTabelas & "_' ORDER BY `SCHEMA_NAME` "
+        sql = "SELECT `schema_name` FROM `information_schema`.`SCHEMATA` WHERE LEFT(`SCHEMA_NAME`, " & Len(strPrefixoTabelas) + 1 & ") = '" & strPrefixoTabelas & "_' ORDER BY `SCHEMA_NAME` "
 
-        rub_ListarEmpresas = New Recordset
+        rsEmpresas = New Recordset
 
         lvEmpresas.Items.Clear()
 
-        Consultar(ini_sql, rub_ListarEmpresas)
+        Consultar(sql, rsEmpresas)
 
-        If rub_ListarEmpresas.RecordCount > 0 Then
+        If rsEmpresas.RecordCount > 0 Then
 
-            rub_ListarEmpresas.MoveLast()
-            rub_ListarEmpresas.MoveFirst()
+            rsEmpresas.MoveLast()
+            rsEmpresas.MoveFirst()
 
-            While Not rub_ListarEmpresas.EOF
+            While Not rsEmpresas.EOF
 
-                lvEmpresas.Items.Add(UCase(Mid(CStr(rub_ListarEmpresas.Fields("schema_name").Value), Len(strPrefixoTabelas) + 2)))
+                lvEmpresas.Items.Add(UCase(Mid(CStr(rsEmpresas.Fields("schema_name").Value), Len(strPrefixoTabelas) + 2)))
 
-                rub_ListarEmpresas.MoveNext()
+                rsEmpresas.MoveNext()
 
             End While
 
@@ -379,13 +379,13 @@ Public Class frmCadastroUsuarios
 
         Dim sql As String = ""
 
-        sql = "DELETE FROM `" & strPrefixoTabelas & "`.`usuarios_empresas` WHERE `id_usuario` = " & CStr(id_usuario) & " "
+        sql = "DELETE FROM `" & strPrefixoTabelas & "`.`usuarios_empresas` WHERE `id_usuario` = " & id_usuario & " "
 
         Executar(sql, True)
 
         For i As Integer = 0 To lvEmpresas.Items.Count - 1
 
-            sql = "INSERT INTO `" & strPrefixoTabelas & "`.`usuarios_empresas` SET `id_usuario` = " & CStr(id_usuario) & ", `empresa` = '" & lvEmpresas.Items(i).Text & "', `permissao` = " & CStr(lvEmpresas.Items(i).Checked) & " "
+            sql = "INSERT INTO `" & strPrefixoTabelas & "`.`usuarios_empresas` SET `id_usuario` = " & id_usuario & ", `empresa` = '" & lvEmpresas.Items(i).Text & "', `permissao` = " & lvEmpresas.Items(i).Checked & " "
 
             Executar(sql, True)
 
@@ -496,19 +496,19 @@ Public Class frmCadastroUsuarios
     Private Sub ListarPerfis()
 
         Dim sql As String = ""
-        Dim rubDados As New Recordset
+        Dim rsDados As New Recordset
 
         sql = "SELECT * FROM `" & strPrefixoTabelas & "`.`permissao_menu` ORDER BY `id_permissao` "
 
-        If Consultar(sql, rubDados) Then
+        If Consultar(sql, rsDados) Then
 
-            If rubDados.RecordCount > 0 Then
+            If rsDados.RecordCount > 0 Then
 
-                While Not rubDados.EOF
+                While Not rsDados.EOF
 
-                    cbPerfilMenu.Items.Add(Format(rubDados.Fields("id_permissao").Value, "00") & ". " & rubDados.Fields("descricao").Value)
+                    cbPerfilMenu.Items.Add(Format(rsDados.Fields("id_permissao").Value, "00") & ". " & rsDados.Fields("descricao").Value)
 
-                    rubDados.MoveNext()
+                    rsDados.MoveNext()
 
                 End While
 
