@@ -48,14 +48,14 @@ Public Class frmCadastroBancos
 
     '*** Pesquisa os dados do banco 'PESQUISA'
     Private Sub btPesquisar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btPesquisar.Click
-        Dim frmfrmPesquisa As New frmPesquisa ' Formulário de pesquisa
-        frmfrmPesquisa.pFormOrigem = Me ' Passa o formulário origem
-        frmfrmPesquisa.pTituloJanela = "Pesquisar Bancos" ' Título da janela
+        Dim formPesquisa As New frmPesquisa ' Formulário de pesquisa
+        formPesquisa.pFormOrigem = Me ' Passa o formulário origem
+        formPesquisa.pTituloJanela = "Pesquisar Bancos" ' Título da janela
         ' The method is named here as text, so renaming LocalizarBancosCadastro means changing
         ' this string as well.
-        frmfrmPesquisa.pMetodoOrigem = "LocalizarBancosCadastro" ' Função origem
-        frmfrmPesquisa.SetarDadosPesquisa("bancos", "") ' Seta os dados da pesquisa
-        frmfrmPesquisa.Show(Me)  ' Dispara o formulário de pesquisa
+        formPesquisa.pMetodoOrigem = "LocalizarBancosCadastro" ' Função origem
+        formPesquisa.SetarDadosPesquisa("bancos", "") ' Seta os dados da pesquisa
+        formPesquisa.Show(Me)  ' Dispara o formulário de pesquisa
     End Sub
 
     '*** Subrotina para salvar ou incluir os 

@@ -51,7 +51,7 @@ Partial Class frmCadastroFaturas
         Me.txtAliquotaIcms = New System.Windows.Forms.TextBox
         Me.Label5 = New System.Windows.Forms.Label
         Me.txtValorIcms = New System.Windows.Forms.TextBox
-        Me.lbValorImcs = New System.Windows.Forms.Label
+        Me.lbValorIcms = New System.Windows.Forms.Label
         Me.txtValorTotal = New System.Windows.Forms.TextBox
         Me.lbValorTotal = New System.Windows.Forms.Label
         Me.gbCliente = New System.Windows.Forms.GroupBox
@@ -238,7 +238,7 @@ Partial Class frmCadastroFaturas
         Me.gbComposicaoFatura.Controls.Add(Me.txtAliquotaIcms)
         Me.gbComposicaoFatura.Controls.Add(Me.Label5)
         Me.gbComposicaoFatura.Controls.Add(Me.txtValorIcms)
-        Me.gbComposicaoFatura.Controls.Add(Me.lbValorImcs)
+        Me.gbComposicaoFatura.Controls.Add(Me.lbValorIcms)
         Me.gbComposicaoFatura.Controls.Add(Me.txtValorTotal)
         Me.gbComposicaoFatura.Controls.Add(Me.lbValorTotal)
         Me.gbComposicaoFatura.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -382,16 +382,16 @@ Partial Class frmCadastroFaturas
         Me.txtValorIcms.Text = "0,00"
         Me.txtValorIcms.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
-        'lbValorImcs
+        'lbValorIcms
         '
-        Me.lbValorImcs.AutoSize = True
-        Me.lbValorImcs.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lbValorImcs.Location = New System.Drawing.Point(295, 118)
-        Me.lbValorImcs.Name = "lbValorImcs"
-        Me.lbValorImcs.Size = New System.Drawing.Size(101, 13)
-        Me.lbValorImcs.TabIndex = 2
-        Me.lbValorImcs.Text = "Valor do ICMS (R$):"
-        Me.lbValorImcs.TextAlign = System.Drawing.ContentAlignment.TopRight
+        Me.lbValorIcms.AutoSize = True
+        Me.lbValorIcms.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lbValorIcms.Location = New System.Drawing.Point(295, 118)
+        Me.lbValorIcms.Name = "lbValorIcms"
+        Me.lbValorIcms.Size = New System.Drawing.Size(101, 13)
+        Me.lbValorIcms.TabIndex = 2
+        Me.lbValorIcms.Text = "Valor do ICMS (R$):"
+        Me.lbValorIcms.TextAlign = System.Drawing.ContentAlignment.TopRight
         '
         'txtValorTotal
         '
@@ -921,7 +921,7 @@ Partial Class frmCadastroFaturas
     Friend WithEvents txtUf As System.Windows.Forms.TextBox
     Friend WithEvents lbStatus As System.Windows.Forms.Label
     Friend WithEvents txtValorIcms As System.Windows.Forms.TextBox
-    Friend WithEvents lbValorImcs As System.Windows.Forms.Label
+    Friend WithEvents lbValorIcms As System.Windows.Forms.Label
     Friend WithEvents txtNFe As System.Windows.Forms.TextBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents chkParcelaUnica As System.Windows.Forms.CheckBox

@@ -457,11 +457,11 @@ Public Class frmCadastroFaturas
         'verifica a lista de impostos possíveis de recolher sobre uma fatura 
         'de venda de energia e insere um item de retenção para cada imposto
         'na listview de retenções
-        Dim valorCofins, valorCsll, valorIrff, valorPis As Double
+        Dim valorCofins, valorCsll, valorIrrf, valorPis As Double
 
         valorCofins = 0
         valorCsll = 0
-        valorIrff = 0
+        valorIrrf = 0
         valorPis = 0
 
         lvRetencao.Items.Clear()
@@ -474,7 +474,7 @@ Public Class frmCadastroFaturas
             ' A rate of exactly 1 uses the irrf setting, and any other positive rate uses
             ' irrf_uniao. Each tax is rounded to cents on its own, and the total row adds the
             ' rounded values. For example, a 3% setting on 1.000,00 gives 30,00.
-            valorIrff = Math.Round(valor * (IIf(aliquota = 1, getConfig("impostos.percentual.irrf"), getConfig("impostos.percentual.irrf_uniao")) / 100), 2)
+            valorIrrf = Math.Round(valor * (IIf(aliquota = 1, getConfig("impostos.percentual.irrf"), getConfig("impostos.percentual.irrf_uniao")) / 100), 2)
             valorPis = Math.Round(valor * (getConfig("impostos.percentual.pis") / 100), 2)
 
             lvRetencao.Items.Add("COFINS (" & getConfig("impostos.percentual.cofins") & "%)")
@@ -485,14 +485,14 @@ Public Class frmCadastroFaturas
             lvRetencao.Items(lvRetencao.Items.Count - 1).BackColor = Drawing.Color.WhiteSmoke
 
             lvRetencao.Items.Add("IRRF (" & IIf(aliquota = 1, getConfig("impostos.percentual.irrf"), getConfig("impostos.percentual.irrf_uniao")) & "%)")
-            lvRetencao.Items(lvRetencao.Items.Count - 1).SubItems.Add(Format(valorIrff, "Standard"))
+            lvRetencao.Items(lvRetencao.Items.Count - 1).SubItems.Add(Format(valorIrrf, "Standard"))
 
             lvRetencao.Items.Add("PIS (" & getConfig("impostos.percentual.pis") & "%)")
             lvRetencao.Items(lvRetencao.Items.Count - 1).SubItems.Add(Format(valorPis, "Standard"))
             lvRetencao.Items(lvRetencao.Items.Count - 1).BackColor = Drawing.Color.WhiteSmoke
 
             lvRetencao.Items.Add("Total (R$)")
-            lvRetencao.Items(lvRetencao.Items.Count - 1).SubItems.Add(Format(valorCofins + valorCsll + valorIrff + valorPis, "Standard"))
+            lvRetencao.Items(lvRetencao.Items.Count - 1).SubItems.Add(Format(valorCofins + valorCsll + valorIrrf + valorPis, "Standard"))
             lvRetencao.Items(lvRetencao.Items.Count - 1).ForeColor = Drawing.Color.Blue
 
         Else
@@ -576,7 +576,7 @@ Public Class frmCadastroFaturas
 
         Dim strSql As String = ""
         Dim rsDados As New ADODB.Recordset
-        Dim lngNovoId As Integer = 0
+        Dim intNovoId As Integer = 0
 
         If txtNumFatura.Text.Trim = "" Then
             strSql = "INSERT INTO `faturas` SET "
@@ -626,9 +626,9 @@ Public Class frmCadastroFaturas
             strSql &= "FROM `faturas` "
 
             If Consultar(strSql, rsDados) Then
-                ' An empty table gives NULL, which is taken as 1. On edits lngNovoId stays 0, and
+                ' An empty table gives NULL, which is taken as 1. On edits intNovoId stays 0, and
                 ' the final message relies on that.
-                lngNovoId = IIf(IsDBNull(rsDados.Fields("novoId").Value), 1, rsDados.Fields("novoId").Value)
+                intNovoId = IIf(IsDBNull(rsDados.Fields("novoId").Value), 1, rsDados.Fields("novoId").Value)
             End If
 
             rsDados.Close()
@@ -646,7 +646,7 @@ Public Class frmCadastroFaturas
         strSql &= "WHERE `id_fatura` = "
 
         If txtNumFatura.Text.Trim = "" Then
-            strSql &= lngNovoId & " "
+            strSql &= intNovoId & " "
         Else
             strSql &= somenteDigitos(txtNumFatura.Text) & " "
         End If
@@ -663,7 +663,7 @@ Public Class frmCadastroFaturas
         For i = 0 To lvComposicao.Items.Count - 1
 
             strSql = "INSERT INTO `faturas_itens` SET "
-            strSql &= "`id_fatura` = " & IIf(txtNumFatura.Text.Trim = "", lngNovoId, somenteDigitos(txtNumFatura.Text)) & ", "
+            strSql &= "`id_fatura` = " & IIf(txtNumFatura.Text.Trim = "", intNovoId, somenteDigitos(txtNumFatura.Text)) & ", "
             ' Type and CFOP go in without quotes, so those columns must hold plain numbers.
             strSql &= "`id_tipo_item` = " & lvComposicao.Items(i).SubItems(9).Text & ", "
             strSql &= "`descricao` = '" & escaparTextoSql(lvComposicao.Items(i).SubItems(0).Text) & "', "
@@ -697,7 +697,7 @@ Public Class frmCadastroFaturas
         For intCont = 1 To IIf(chkParcelaUnica.Checked, 1, 3)
 
             strSql = "INSERT INTO `parcelas` SET "
-            strSql &= "`id_fatura` = " & IIf(txtNumFatura.Text.Trim = "", lngNovoId, somenteDigitos(txtNumFatura.Text)) & ", "
+            strSql &= "`id_fatura` = " & IIf(txtNumFatura.Text.Trim = "", intNovoId, somenteDigitos(txtNumFatura.Text)) & ", "
             strSql &= "`id_parcela` = " & intCont & ", "
             ' This form always writes sub-installment 1.
             strSql &= "`id_sub_parcela` = 1, "
@@ -710,10 +710,10 @@ Public Class frmCadastroFaturas
         Next intCont
 
         If txtNumFatura.Text.Trim = "" Then
-            txtNumFatura.Text = Format(lngNovoId, "000")
+            txtNumFatura.Text = Format(intNovoId, "000")
         End If
 
-        If lngNovoId = 0 Then
+        If intNovoId = 0 Then
             MsgBox("Fatura gravada com sucesso!", vbInformation)
         Else
             MsgBox("Nova fatura criada com sucesso!", vbInformation)

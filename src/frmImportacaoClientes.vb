@@ -16,9 +16,9 @@ Public Class frmImportacaoClientes
             ' Load XLSX file.
             ef.LoadXlsx(TextBox1.Text, XlsxOptions.None)
 
-            Dim cc As String
+            Dim sql As String
 
-            cc = ""
+            sql = ""
 
             Dim i As Integer
             Dim codMunicipio As String
@@ -41,17 +41,17 @@ Public Class frmImportacaoClientes
                 ' address, the second the alternative, and any further ones are dropped.
                 Dim dados As String() = Split(GetValorXlsx(ef, i, 16).Trim, " - ")
 
-                cc = "INSERT INTO `contatos` SET "
-                cc &= "`nome` = '" & EscaparSql(GetValorXlsx(ef, i, 14).Trim) & "', "
-                cc &= "`telefone` = '" & FormatTelefone(GetValorXlsx(ef, i, 15)) & "', "
-                cc &= "`email` = '" & EscaparSql(dados(0).Trim) & "', "
+                sql = "INSERT INTO `contatos` SET "
+                sql &= "`nome` = '" & EscaparSql(GetValorXlsx(ef, i, 14).Trim) & "', "
+                sql &= "`telefone` = '" & FormatTelefone(GetValorXlsx(ef, i, 15)) & "', "
+                sql &= "`email` = '" & EscaparSql(dados(0).Trim) & "', "
                 If dados.Length = 1 Then
-                    cc &= "`email_alternativo` = '', "
+                    sql &= "`email_alternativo` = '', "
                 Else
-                    cc &= "`email_alternativo` = '" & EscaparSql(dados(1).Trim) & "', "
+                    sql &= "`email_alternativo` = '" & EscaparSql(dados(1).Trim) & "', "
                 End If
-                cc &= "`data_alteracao` = CURRENT_TIMESTAMP() "
-                If Executar(cc, True) Then
+                sql &= "`data_alteracao` = CURRENT_TIMESTAMP() "
+                If Executar(sql, True) Then
                     ' If the contact insert fails, idContato stays 0 and the client row is still
                     ' inserted with `id_contato` = 0.
                     idContato = GetLastInsertID("`contatos`")
@@ -62,30 +62,30 @@ Public Class frmImportacaoClientes
                 codMunicipio = getCodMunicipio(GetValorXlsx(ef, i, 11).Trim, Microsoft.VisualBasic.Left(GetValorXlsx(ef, i, 12).Trim, 2))
                 codUf = getCodUf(Microsoft.VisualBasic.Left(GetValorXlsx(ef, i, 12).Trim, 2))
 
-                cc = "INSERT INTO `clientes` SET "
-                cc &= "`contrato` = '" & EscaparSql(GetValorXlsx(ef, i, 1).Trim) & "', "
-                cc &= "`nome` = '" & EscaparSql(GetValorXlsx(ef, i, 2).Trim) & " - " & EscaparSql(GetValorXlsx(ef, i, 3).Trim) & "', "
-                cc &= "`cnpj` = '" & FormatCnpj(GetValorXlsx(ef, i, 4)) & "', "
-                cc &= "`ie` = '" & EscaparSql(GetValorXlsx(ef, i, 5).Trim) & "', "
-                cc &= "`im` = '', "
-                cc &= "`endereco` = '" & EscaparSql(GetValorXlsx(ef, i, 6).Trim) & "', "
-                cc &= "`numero` = '" & EscaparSql(GetValorXlsx(ef, i, 7).Trim) & "', "
-                cc &= "`cep` = '" & FormatCep(GetValorXlsx(ef, i, 8)) & "', "
-                cc &= "`complemento` = '" & EscaparSql(GetValorXlsx(ef, i, 9).Trim) & "', "
-                cc &= "`bairro` = '" & EscaparSql(GetValorXlsx(ef, i, 10).Trim) & "', "
+                sql = "INSERT INTO `clientes` SET "
+                sql &= "`contrato` = '" & EscaparSql(GetValorXlsx(ef, i, 1).Trim) & "', "
+                sql &= "`nome` = '" & EscaparSql(GetValorXlsx(ef, i, 2).Trim) & " - " & EscaparSql(GetValorXlsx(ef, i, 3).Trim) & "', "
+                sql &= "`cnpj` = '" & FormatCnpj(GetValorXlsx(ef, i, 4)) & "', "
+                sql &= "`ie` = '" & EscaparSql(GetValorXlsx(ef, i, 5).Trim) & "', "
+                sql &= "`im` = '', "
+                sql &= "`endereco` = '" & EscaparSql(GetValorXlsx(ef, i, 6).Trim) & "', "
+                sql &= "`numero` = '" & EscaparSql(GetValorXlsx(ef, i, 7).Trim) & "', "
+                sql &= "`cep` = '" & FormatCep(GetValorXlsx(ef, i, 8)) & "', "
+                sql &= "`complemento` = '" & EscaparSql(GetValorXlsx(ef, i, 9).Trim) & "', "
+                sql &= "`bairro` = '" & EscaparSql(GetValorXlsx(ef, i, 10).Trim) & "', "
                 ' These codes go in unquoted, so they must already be valid SQL literals.
-                cc &= "`cod_municipio` = " & codMunicipio & ", "
-                cc &= "`municipio` = '" & EscaparSql(GetValorXlsx(ef, i, 11).Trim) & "', "
-                cc &= "`cod_uf` = " & codUf & ", "
-                cc &= "`uf` = '" & EscaparSql(Microsoft.VisualBasic.Left(GetValorXlsx(ef, i, 12).Trim, 2)) & "', "
-                cc &= "`retencao` = 0, "
-                cc &= "`icms` = 0, "
-                cc &= "`id_contato` = " & idContato & ", "
-                cc &= "`data_alteracao` = CURRENT_TIMESTAMP(), "
-                cc &= "`conta_contabil` = '" & EscaparSql(GetValorXlsx(ef, i, 13).Trim) & "', "
-                cc &= "`centro_custo_geracao` = '', "
-                cc &= "`centro_custo_comercializacao` = '' "
-                If Not Executar(cc, True) Then
+                sql &= "`cod_municipio` = " & codMunicipio & ", "
+                sql &= "`municipio` = '" & EscaparSql(GetValorXlsx(ef, i, 11).Trim) & "', "
+                sql &= "`cod_uf` = " & codUf & ", "
+                sql &= "`uf` = '" & EscaparSql(Microsoft.VisualBasic.Left(GetValorXlsx(ef, i, 12).Trim, 2)) & "', "
+                sql &= "`retencao` = 0, "
+                sql &= "`icms` = 0, "
+                sql &= "`id_contato` = " & idContato & ", "
+                sql &= "`data_alteracao` = CURRENT_TIMESTAMP(), "
+                sql &= "`conta_contabil` = '" & EscaparSql(GetValorXlsx(ef, i, 13).Trim) & "', "
+                sql &= "`centro_custo_geracao` = '', "
+                sql &= "`centro_custo_comercializacao` = '' "
+                If Not Executar(sql, True) Then
                     MsgBox("Erro ao inserir!", MsgBoxStyle.Exclamation)
                 End If
 

@@ -30,7 +30,7 @@ Partial Class frmListagemFaturasEmAberto
         Me.rbOrdenarPorFaturaParcela = New System.Windows.Forms.RadioButton
         Me.gbPorVencimento = New System.Windows.Forms.GroupBox
         Me.dtpDataVencimento = New System.Windows.Forms.DateTimePicker
-        Me.gbPorCompetencia = New System.Windows.Forms.GroupBox
+        Me.gbPosicao = New System.Windows.Forms.GroupBox
         Me.dtpPosicao = New System.Windows.Forms.DateTimePicker
         Me.GroupBox2 = New System.Windows.Forms.GroupBox
         Me.Label3 = New System.Windows.Forms.Label
@@ -46,7 +46,7 @@ Partial Class frmListagemFaturasEmAberto
         Me.GroupBox1.SuspendLayout()
         Me.GroupBox3.SuspendLayout()
         Me.gbPorVencimento.SuspendLayout()
-        Me.gbPorCompetencia.SuspendLayout()
+        Me.gbPosicao.SuspendLayout()
         Me.GroupBox2.SuspendLayout()
         Me.tsMenuPrincipal.SuspendLayout()
         Me.SuspendLayout()
@@ -56,7 +56,7 @@ Partial Class frmListagemFaturasEmAberto
         Me.GroupBox1.Controls.Add(Me.chkVencimento)
         Me.GroupBox1.Controls.Add(Me.GroupBox3)
         Me.GroupBox1.Controls.Add(Me.gbPorVencimento)
-        Me.GroupBox1.Controls.Add(Me.gbPorCompetencia)
+        Me.GroupBox1.Controls.Add(Me.gbPosicao)
         Me.GroupBox1.Controls.Add(Me.GroupBox2)
         Me.GroupBox1.Location = New System.Drawing.Point(14, 59)
         Me.GroupBox1.Margin = New System.Windows.Forms.Padding(5)
@@ -127,15 +127,15 @@ Partial Class frmListagemFaturasEmAberto
         Me.dtpDataVencimento.Size = New System.Drawing.Size(95, 20)
         Me.dtpDataVencimento.TabIndex = 14
         '
-        'gbPorCompetencia
+        'gbPosicao
         '
-        Me.gbPorCompetencia.Controls.Add(Me.dtpPosicao)
-        Me.gbPorCompetencia.Location = New System.Drawing.Point(6, 89)
-        Me.gbPorCompetencia.Name = "gbPorCompetencia"
-        Me.gbPorCompetencia.Size = New System.Drawing.Size(107, 45)
-        Me.gbPorCompetencia.TabIndex = 2
-        Me.gbPorCompetencia.TabStop = False
-        Me.gbPorCompetencia.Text = "Posição"
+        Me.gbPosicao.Controls.Add(Me.dtpPosicao)
+        Me.gbPosicao.Location = New System.Drawing.Point(6, 89)
+        Me.gbPosicao.Name = "gbPosicao"
+        Me.gbPosicao.Size = New System.Drawing.Size(107, 45)
+        Me.gbPosicao.TabIndex = 2
+        Me.gbPosicao.TabStop = False
+        Me.gbPosicao.Text = "Posição"
         '
         'dtpPosicao
         '
@@ -266,7 +266,7 @@ Partial Class frmListagemFaturasEmAberto
         Me.GroupBox3.ResumeLayout(False)
         Me.GroupBox3.PerformLayout()
         Me.gbPorVencimento.ResumeLayout(False)
-        Me.gbPorCompetencia.ResumeLayout(False)
+        Me.gbPosicao.ResumeLayout(False)
         Me.GroupBox2.ResumeLayout(False)
         Me.GroupBox2.PerformLayout()
         Me.tsMenuPrincipal.ResumeLayout(False)
@@ -276,7 +276,7 @@ Partial Class frmListagemFaturasEmAberto
 
     End Sub
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
-    Friend WithEvents gbPorCompetencia As System.Windows.Forms.GroupBox
+    Friend WithEvents gbPosicao As System.Windows.Forms.GroupBox
     Friend WithEvents gbPorVencimento As System.Windows.Forms.GroupBox
     Friend WithEvents dtpDataVencimento As System.Windows.Forms.DateTimePicker
     Friend WithEvents tsMenuPrincipal As WelroRa.NET.ToolStripEx

@@ -121,13 +121,13 @@ Module modAutoUpdateInternet
     Function ArquivoDesatualizado(ByVal linha As String) As Boolean
         Dim arrayLinha() As String = linha.Split(";"c)
         Dim remUpdateFile As String = arrayLinha(0)
-        Dim versaoMobile() As String = arrayLinha(1).Split("."c)
-        Dim dateLocal As DateTime = arrayLinha(2)
+        Dim versaoRemota() As String = arrayLinha(1).Split("."c)
+        Dim dataRemota As DateTime = arrayLinha(2)
 
         If File.Exists(My.Application.Info.DirectoryPath + "\" + remUpdateFile) Then
-            If versaoMobile(0) = "0" And versaoMobile(1) = "0" And versaoMobile(2) = "0" And versaoMobile(3) = "0" Then
+            If versaoRemota(0) = "0" And versaoRemota(1) = "0" And versaoRemota(2) = "0" And versaoRemota(3) = "0" Then
                 ' pré formatação da versão inicial
-                If dateLocal >= File.GetLastWriteTimeUtc(My.Application.Info.DirectoryPath + "\" + remUpdateFile) Then
+                If dataRemota >= File.GetLastWriteTimeUtc(My.Application.Info.DirectoryPath + "\" + remUpdateFile) Then
                     ArquivoDesatualizado = True
                 End If
             ElseIf New Version(arrayLinha(1)) > New Version(modAutoUpdateInternet.GetFileVersion(My.Application.Info.DirectoryPath + "\" + remUpdateFile)) Then

@@ -20,11 +20,11 @@ Module modAutoUpdateLan
         updVersion = 0
 
         ' controles de arquivos
-        Dim localFile As String
+        Dim remoteFile As String
         Dim updFile As String
         Dim updInfo As String
 
-        localFile = ""
+        remoteFile = ""
         updFile = ""
 
         updInfo = ""
@@ -68,10 +68,10 @@ Module modAutoUpdateLan
 
                         If Not NomeArquivoValido(nomeArquivo) Then Continue For
 
-                        localFile = remotePath + "\" + System.Reflection.Assembly.GetEntryAssembly().GetName().Name + "\" + nomeArquivo
+                        remoteFile = remotePath + "\" + System.Reflection.Assembly.GetEntryAssembly().GetName().Name + "\" + nomeArquivo
                         updFile = My.Application.Info.DirectoryPath + "\Update\" + nomeArquivo
 
-                        File.Copy(localFile, updFile)
+                        File.Copy(remoteFile, updFile)
 
                         updInfo = updInfo + "COPY """ + updFile + """ """ + My.Application.Info.DirectoryPath + "\" + nomeArquivo + """" + vbCrLf
                     Next
