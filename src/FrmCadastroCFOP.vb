@@ -35,7 +35,7 @@ Public Class frmCadastroCFOP
                 If Rs.Fields("ativo").Value = "GRUPO" Then
                     ' The group key is the first character of the code, so every item whose code
                     ' starts with the same digit falls under this group's header.
-                    lvCfop.Groups.Add(New ListViewGroup(CStr(Strings.Left(Rs.Fields("cfop").Value, 1)), CStr(Rs.Fields("cfop").Value & " - " & Rs.Fields("descricao").Value)))
+                    lvCfop.Groups.Add(New ListViewGroup(Strings.Left(Rs.Fields("cfop").Value, 1), CStr(Rs.Fields("cfop").Value & " - " & Rs.Fields("descricao").Value)))
                 End If
                 Rs.MoveNext()
             Loop

@@ -20,9 +20,9 @@ Public Class frmIntegracaoFinanceiroEstorno
             ' The & operator binds looser than +, so the year is adjusted before joining. The
             ' string is converted to a Date under the current culture, and setting Value raises
             ' this event again.
-            Me.dtpCompetencia.Value = (CStr("01" & "/" & Year(dtpAnterior.Value) + 1))
+            Me.dtpCompetencia.Value = "01" & "/" & Year(dtpAnterior.Value) + 1
         ElseIf Month(Me.dtpCompetencia.Value) = 12 And Month(Me.dtpAnterior.Value) = 1 Then
-            Me.dtpCompetencia.Value = (CStr("12" & "/" & Year(dtpAnterior.Value) - 1))
+            Me.dtpCompetencia.Value = "12" & "/" & Year(dtpAnterior.Value) - 1
         End If
     End Sub
 

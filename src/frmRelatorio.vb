@@ -18,7 +18,7 @@ Public Class frmRelatorio
 
     Private Sub frmReportViewer_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'crViewer = de preferência ao nome que foi atribuído ao COntrol CrystalReportViewer do Form
-        crViewer.ReportSource = CType(cryRpt, Object)
+        crViewer.ReportSource = cryRpt
 
         Call HideCrystalViewerTab()
 
@@ -32,7 +32,7 @@ Public Class frmRelatorio
             ' If the page count cannot be read, it stays 0. Then the single-page check below does
             ' not match, and btProxima_Click never finds the last page, so Próxima and Última stay
             ' enabled.
-            pTotalPaginas = CInt(cryRpt.FormatEngine.GetLastPageNumber(New ReportPageRequestContext()))
+            pTotalPaginas = cryRpt.FormatEngine.GetLastPageNumber(New ReportPageRequestContext())
         Catch ex As Exception
             pTotalPaginas = 0
         End Try
