@@ -193,7 +193,7 @@ Partial Class frmCadastroClientes
         Me.txtCelularContato.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtCelularContato.HidePromptOnLeave = True
         Me.txtCelularContato.Location = New System.Drawing.Point(485, 80)
-        Me.txtCelularContato.Mask = "(99) 0000-0000"
+        Me.txtCelularContato.Mask = "(99) 00000-0000"
         Me.txtCelularContato.Name = "txtCelularContato"
         Me.txtCelularContato.ReadOnly = True
         Me.txtCelularContato.Size = New System.Drawing.Size(115, 23)

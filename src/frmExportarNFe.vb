@@ -281,12 +281,12 @@ Public Class frmExportarNFe
                 strLinha = strLinha & "X|9|" & vbNewLine
 
                 strLinha = strLinha & "Y|" & vbNewLine
-                ' dblDescontos is the (negative) sum of the negative items, so adding it takes the
-                ' discount off the net value.
+                ' The net value is the total less the retentions, as the installment split below has
+                ' it: valor_total already holds the negative items, so the discount is not taken again.
                 strLinha = strLinha & "Y02|" & rstDados.Fields("id_fatura").Value & "|" & _
                         formatValorNFe(rstDados.Fields("valor_total").Value, 2) & "|" & _
                         IIf(dblDescontos = 0, "", (formatValorNFe(IIf((dblDescontos < 0), (dblDescontos * -1), dblDescontos), 2))) & "|" & _
-                        formatValorNFe((rstDados.Fields("valor_total").Value + dblDescontos - (dblRetCofins + dblRetCsll + dblRetIrrf + dblRetPis)), 2) & "|" & _
+                        formatValorNFe((rstDados.Fields("valor_total").Value - (dblRetCofins + dblRetCsll + dblRetIrrf + dblRetPis)), 2) & "|" & _
                         vbNewLine
 
                 ' Y07 amounts come from this split of the net total, not from valor_parcela. Only

@@ -95,7 +95,7 @@ Public Class CadastrosTests
     <Fact>
     Public Sub ClienteNovoSalvaPesquisaVinculaContatoEExclui()
         Dim principal = Entrar()
-        modDatabase.Executar("INSERT INTO `contatos` (`id`, `nome`, `email`) VALUES (7, 'Maria', 'maria@exemplo.com')", True)
+        modDatabase.Executar("INSERT INTO `contatos` (`id`, `nome`, `email`, `celular`) VALUES (7, 'Maria', 'maria@exemplo.com', '(11) 98765-4321')", True)
         modDatabase.Executar("INSERT INTO `cod_uf_municipio` (`cod_uf`, `uf`, `cod_municipio`, `nome_municipio`) VALUES (15, 'PA', 1505502, ?)", True, "Pau D'Arco")
         principal.MenuCadastroDeClientes.PerformClick()
         Dim frm = Aberta(Of frmCadastroClientes)()
@@ -110,6 +110,7 @@ Public Class CadastrosTests
         frm.btProcurarContato.PerformClick()
         Escolher("7")
         Assert.Equal("Maria", frm.txtNomeContato.Text)
+        Assert.Equal("(11) 98765-4321", frm.txtCelularContato.Text) ' celular de nove dígitos, inteiro
         frm.botaoSalvar.PerformClick()
         Dim id = CStr(Valor("SELECT `id` FROM `clientes` WHERE `nome` = 'Cliente Um' AND `id_contato` = 7 AND `conta_contabil` = '112.01.1.1.01.00.001' AND `cod_municipio` = 1505502"))
         frm.txtId.Text = id

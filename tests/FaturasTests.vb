@@ -135,9 +135,12 @@ Public Class FaturasTests
         Responder(MsgBoxResult.Yes)
         NovoCliente()
         modDatabase.Executar("INSERT INTO `cod_uf_municipio` (`cod_uf`, `uf`, `cod_municipio`, `nome_municipio`) VALUES (52, 'GO', 5208707, 'Goiânia'), (35, 'SP', 3550308, 'São Paulo')", True)
-        FaturaGravada(principal)
-        ' a fatura 1 ganha um desconto de 100,00 e fica com duas parcelas; a fatura 2 não tem parcelas
-        modDatabase.Executar("INSERT INTO `faturas_itens` (`id_fatura`, `id_tipo_item`, `descricao`, `cfop`, `quantidade`, `valor_unitario`, `valor_total`, `valor_icms`) VALUES (1, 1, 'Desconto', 6251, 1, -100, -100, 0)", True)
+        ' a fatura 1, gravada pela tela com um desconto de 100,00 (e o seu ICMS) no total, fica com duas
+        ' parcelas; a fatura 2 não tem parcelas
+        Dim fatura = NovaFatura(principal, "100", "10")
+        IncluirItem(fatura, "1", "-100")
+        fatura.botaoSalvar.PerformClick()
+        fatura.Close()
         modDatabase.Executar("DELETE FROM `parcelas` WHERE `id_fatura` = 1 AND `id_parcela` = 3", True)
         modDatabase.Executar("INSERT INTO `faturas` (`id_fatura`, `id_nfe`, `id_cliente`, `mes_fatura`, `ano_fatura`, `data_emissao`, `valor_total`, `valor_icms`, `valor_pis`, `valor_cofins`, `fornecimento`) SELECT 2, 2, 1, `mes_fatura`, `ano_fatura`, `data_emissao`, 50, 0, 0, 0, 1 FROM `faturas` WHERE `id_fatura` = 1", True)
         modDatabase.Executar("INSERT INTO `faturas_itens` (`id_fatura`, `id_tipo_item`, `descricao`, `cfop`, `quantidade`, `valor_unitario`, `valor_total`, `valor_icms`) VALUES (2, 1, 'Energia', 6251, 5, 10, 50, 0)", True)
@@ -159,9 +162,9 @@ Public Class FaturasTests
         Assert.StartsWith("B|52||Venda de Energia Eletrica|1|55|1|1|", linhas(2))
         Assert.Contains(linhas, Function(l) l.StartsWith("I|1||Energia CT-01|27160000||6251|MWh|100.0000|10.0000|1000.00|"))
         Assert.Contains(linhas, Function(l) l.StartsWith("N05|0|30|5|||1136.36|12.00|136.36|"))
-        ' líquido = total - desconto - retenções (66,48); as duas parcelas dividem o total menos as retenções
-        Assert.Contains("Y02|1|1136.36|100.00|969.88|", linhas)
-        Assert.Equal({"534.94", "534.94"}, linhas.Where(Function(l) l.StartsWith("Y07|Fatura 001/")).Select(Function(l) l.Split("|"c)(3)))
+        ' líquido = total (já com o desconto) - retenções (59,83), a soma das duas parcelas
+        Assert.Contains("Y02|1|1022.72|100.00|962.89|", linhas)
+        Assert.Equal({"481.44", "481.45"}, linhas.Where(Function(l) l.StartsWith("Y07|Fatura 001/")).Select(Function(l) l.Split("|"c)(3)))
         Assert.Equal(pasta, My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Contoso Ltda\" & nomeSistema, "CaminhoNFe" & firstToUpper(Mid(mySqlDataBase, 6)), ""))
     End Sub
 
